@@ -1,0 +1,123 @@
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Text
+
+''' <summary>
+''' Same layout as ListViewcapture, but this list marks the selected row instead of the hovered one.
+''' </summary>
+Public Class ListViewpainttools
+    Inherits ListView
+    Dim imgList As New ImageList()
+    ''' <summary>
+    ''' Despite its name, this is an accent-colour brush. It fills the selection strip and the first
+    ''' pass of the selected label.
+    ''' </summary>
+    Dim blackPen As New SolidBrush(Color.FromArgb(213, 0, 80))
+    Dim selectedpen As New Pen(Color.Black, 3)
+
+
+    Sub New()
+        MyBase.New()
+
+        OwnerDraw = True
+        SetStyle(ControlStyles.ReSizeRedraw Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.DoubleBuffer, True)
+        DoubleBuffered = True
+
+        View = View.Details
+        BackColor = Color.WhiteSmoke
+        FullRowSelect = True
+        Columns.Add("", 259)
+        Columns(0).Width = 259
+
+        imgList.ColorDepth = ColorDepth.Depth32Bit
+        imgList.ImageSize = New Size(38, 45)
+
+        SmallImageList = imgList
+    End Sub
+
+    Private Sub Me_DrawColumnHeader(sender As Object, e As DrawListViewColumnHeaderEventArgs) Handles Me.DrawColumnHeader
+        Dim g As Graphics = e.Graphics
+        g.SmoothingMode = SmoothingMode.HighQuality
+        g.PixelOffsetMode = PixelOffsetMode.HighQuality
+        g.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
+
+
+        Dim fillBrush As New SolidBrush(Color.FromArgb(200, 26, 27, 28))
+        Dim rec As New Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
+        g.FillRectangle(fillBrush, rec)
+
+        Dim Column1font As New Font("Segoe UI;", 14, FontStyle.Regular, GraphicsUnit.Pixel)
+        Dim measure As SizeF = g.MeasureString(e.Header.Text, e.Font)
+        Dim TextSize As New Size(CInt(measure.Width), CInt(measure.Width))
+        g.DrawString(e.Header.Text, Column1font, New SolidBrush(Color.White), New Point(8, 5))
+    End Sub
+    Private Sub Me_DrawItem(sender As Object, e As DrawListViewItemEventArgs) Handles Me.DrawItem
+
+        ' Rows are painted per column in DrawSubItem, so nothing is drawn here.
+        e.DrawDefault = False
+    End Sub
+    Private Sub Me_DrawSubItem(sender As Object, e As DrawListViewSubItemEventArgs) Handles Me.DrawSubItem
+
+
+        Dim g As Graphics = e.Graphics
+        g.SmoothingMode = SmoothingMode.AntiAlias
+        g.PixelOffsetMode = PixelOffsetMode.Half
+        g.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
+
+        Dim ItemBackground As New SolidBrush(Color.FromArgb(200, 29, 30, 32))
+
+        If e.ColumnIndex = 0 Then
+
+
+            ' Every row needs an ExtraData in Tag. With no Tag, reading its fields throws.
+            Dim data As ExtraData = e.Item.Tag
+
+            Dim Column2font As New Font("Segoe UI;", 12, FontStyle.Regular, GraphicsUnit.Pixel)
+            Dim nameRect2 As RectangleF = New Rectangle(e.Bounds.X + 34, e.Bounds.Y + 15, e.Bounds.Width - 35, 18)
+            Dim metadateRect As RectangleF = New Rectangle(e.Bounds.X + 10, e.Bounds.Y + 15, e.Bounds.Width - 9, 18)
+
+            Dim sf2 As New StringFormat()
+            sf2.Alignment = StringAlignment.Near
+            sf2.Trimming = StringTrimming.EllipsisPath
+
+            ' A selected row gets the dark fill first, then the accent strip, then the icon and
+            ' label on top.
+            If (e.ItemState And ListViewItemStates.Selected) <> 0 Then
+                e.Graphics.FillRectangle(ItemBackground, e.Bounds)
+
+
+                ' The 4-pixel strip is a fixed 46 px tall and does not follow Bounds.Height.
+                e.Graphics.FillRectangle(blackPen, e.Bounds.X, e.Bounds.Y, 4, 46)
+
+                e.Graphics.DrawImage(data.directionimg, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
+
+                e.Graphics.DrawString(data.directiontxt, Column2font, blackPen, nameRect2, sf2)
+                ' The white label lands on the same rectangle after the accent one, so white is
+                ' what shows.
+                e.Graphics.DrawString(data.directiontxt, Column2font, Brushes.White, nameRect2, sf2)
+            Else
+
+                ' Unselected rows get no fill and no strip, only the label and the icon.
+                e.Graphics.DrawString(data.directiontxt, Column2font, Brushes.White, nameRect2, sf2)
+                e.Graphics.DrawImage(data.directionimg, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
+
+            End If
+
+
+        Else
+
+            ' Columns other than 0 use standard drawing.
+            e.DrawDefault = True
+        End If
+
+    End Sub
+
+    Private Sub ListView1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+        ' The cursor stays Arrow whether or not the pointer is over a row.
+        Dim hittest As ListViewItem = Me.GetItemAt(e.X, e.Y)
+        If Not IsNothing(hittest) Then
+            Cursor = Cursors.Arrow
+        Else
+            Cursor = Cursors.Arrow
+        End If
+    End Sub
+End Class
