@@ -122,7 +122,7 @@ Public Class Capturemenu
     ''' KeyPreview lets KeyDown see Alt+F4 first. The close it raises is cancelled once, then the
     ''' flag resets.
     ''' </summary>
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.Closing
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If _altF4Pressed Then
             If e.CloseReason = CloseReason.UserClosing Then
                 e.Cancel = True

@@ -159,7 +159,7 @@ Partial Class Notification
         Me.Name = "Notification"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Quarenia Notification"
         Me.TopMost = True
         Me.ResumeLayout(False)

@@ -415,7 +415,7 @@ Public Class Settings
         rkApp.DeleteValue(name, False)
     End Sub
 
-    Private Sub RadioButton90_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
+    Private Sub RadioButton90_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.Click
         If My.Settings.STARTUP = True Then
             ' The value name must match the one in RemoveCurrentKey, or turning startup off leaves
             ' the entry behind. The stored path is the entry assembly's location at the time of

@@ -209,7 +209,7 @@ Public Class Uploadanyimage
     ''' Runs on a thread-pool thread and returns the server's reply text. Any exception yields
     ''' Nothing, including a failed read of the connectivity probe below.
     ''' </summary>
-    Private Async Function UploadImage(image As String) As Task(Of String)
+    Public Shared Async Function UploadImage(image As String) As Task(Of String)
         Return Await Task(Of String).Factory.StartNew(Function()
                                                     Try
 
@@ -266,7 +266,7 @@ Public Class Uploadanyimage
     ''' At a 100 ms interval, the 0.05 steps take 20 iterations, about 2 s. The form closed
     ''' afterwards is always Uploading, whatever form is passed in.
     ''' </summary>
-    Private Async Function FadeOut(ByVal o As Form, Optional ByVal interval As Integer = 80) As Task
+    Public Shared Async Function FadeOut(ByVal o As Form, Optional ByVal interval As Integer = 80) As Task
         Try
             While o.Opacity > 0
                 Await Task.Delay(interval)

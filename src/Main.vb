@@ -1,0 +1,49 @@
+''' <summary>
+''' The tray part of the program. The form itself never shows: it owns NotifyIcon1 and its menu,
+''' registers Print Screen for a region capture and, at start, shows Login when no user is logged in.
+''' </summary>
+Public Class Main
+    Private Const WM_HOTKEY As Integer = &H312
+    Private Const PrintScreenHotkey As Integer = 1
+
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        If Not IsHandleCreated Then
+            CreateHandle()
+            Settings.RegisterHotKey(Handle, PrintScreenHotkey, 0, Keys.PrintScreen)
+            If My.Settings.LOGGED Then
+                NotifyIcon1.Visible = True
+            Else
+                Login.Show()
+            End If
+        End If
+        MyBase.SetVisibleCore(False)
+    End Sub
+
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If m.Msg = WM_HOTKEY AndAlso m.WParam.ToInt32() = PrintScreenHotkey Then
+            RegionCaptureToolStripMenuItem_Click(Me, EventArgs.Empty)
+        End If
+        MyBase.WndProc(m)
+    End Sub
+
+    Private Sub RegionCaptureToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegionCaptureToolStripMenuItem.Click
+        Captureregion.Show()
+    End Sub
+
+    Private Sub UploadImageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UploadImageToolStripMenuItem.Click
+        Uploadanyimage.Show()
+    End Sub
+
+    Private Sub SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingsToolStripMenuItem.Click
+        Settings.Show()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Main_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Settings.UnregisterHotKey(Handle, PrintScreenHotkey)
+        NotifyIcon1.Visible = False
+    End Sub
+End Class

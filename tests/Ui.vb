@@ -1,0 +1,61 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives Quarenia's forms the way its own code joins them: default instances of the test's
+''' thread, handlers raised through their names, and awaits resumed by pumping the message loop.
+''' </summary>
+Module Ui
+    Public ReadOnly Forms As Quarenia.My.MyProject.MyForms = Quarenia.My.MyProject.Forms
+    Public ReadOnly Saved As Quarenia.My.MySettings = Quarenia.My.MySettings.Default
+    Public ReadOnly Store As String = Path.Combine(Environment.GetEnvironmentVariable("QUARENIA_STUBS"), "out", "store")
+    Public ReadOnly BrowserLog As String = Environment.GetEnvironmentVariable("QUARENIA_BROWSER_LOG")
+
+    ''' <summary>
+    ''' Closes every form, resets the settings to their defaults and lets awaits resume on this thread.
+    ''' </summary>
+    Public Sub Fresh()
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            form.Dispose()
+        Next
+        Saved.Reset()
+    End Sub
+
+    Public Sub LogIn()
+        Saved.USERID = "demo"
+        Saved.USERPASSWORD = "89e495e7941cf9e40e6980d14a16bf023ccd4c91"
+        Saved.LOGGED = True
+    End Sub
+
+    Public Sub Pump(done As Func(Of Boolean), Optional seconds As Integer = 30)
+        Dim limit As Date = Date.Now.AddSeconds(seconds)
+        Do Until done() OrElse Date.Now > limit
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Assert.True(done(), "timed out")
+    End Sub
+
+    ''' <summary>
+    ''' Calls a member of the program by name, private ones included.
+    ''' </summary>
+    Public Function Run(target As Object, name As String, ParamArray args As Object()) As Object
+        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+        Return target.GetType().GetMethod(name, flags).Invoke(target, args)
+    End Function
+
+    Public Sub Click(target As Object, handler As String)
+        Run(target, handler, Nothing, EventArgs.Empty)
+    End Sub
+
+    Public Function Browsed() As String()
+        Return If(File.Exists(BrowserLog), File.ReadAllLines(BrowserLog), New String() {})
+    End Function
+
+    Public Function NewestStored() As String
+        Return New DirectoryInfo(Store).GetFiles().OrderBy(Function(f) f.LastWriteTimeUtc).Last().FullName
+    End Function
+End Module
