@@ -3,12 +3,17 @@ Public Class LoginTests
         Fresh()
     End Sub
 
-    <Fact>
-    Sub GoodUserClosesLoginShowsTrayAndSavesTheHashedPassword()
+    Private Function Filled(user As String, password As String) As Quarenia.Login
         Dim login As Quarenia.Login = Forms.Login
         login.Show()
-        login.WatermarkTextBox1.Text = "demo"
-        login.WatermarkTextBox2.Text = "demo"
+        login.WatermarkTextBox1.Text = user
+        login.WatermarkTextBox2.Text = password
+        Return login
+    End Function
+
+    <Fact>
+    Sub GoodUserClosesLoginShowsTrayAndSavesTheHashedPassword()
+        Dim login As Quarenia.Login = Filled("demo", "demo")
         Click(login, "FlatButton4_Click")
         Pump(Function() Saved.LOGGED)
         Assert.True(login.IsDisposed)
@@ -16,5 +21,45 @@ Public Class LoginTests
         Assert.Equal("demo", Saved.USERID)
         Assert.Equal("89e495e7941cf9e40e6980d14a16bf023ccd4c91", Saved.USERPASSWORD)
         Assert.True(Application.OpenForms.OfType(Of Quarenia.Tutorial)().Any())
+        Assert.False(Saved.FIRSTRUN)
+    End Sub
+
+    <Fact>
+    Sub LaterLoginShowsNoTutorial()
+        Saved.FIRSTRUN = False
+        Click(Filled("demo", "demo"), "FlatButton4_Click")
+        Pump(Function() Saved.LOGGED)
+        Assert.Empty(Application.OpenForms.OfType(Of Quarenia.Tutorial)())
+    End Sub
+
+    <Fact>
+    Sub EnterWithAWrongPasswordShowsWrongUserInformation()
+        Dim login As Quarenia.Login = Filled("demo", "wrong")
+        Run(login, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Pump(Function() login.Label4.Visible)
+        Assert.False(Saved.LOGGED)
+        Assert.False(login.IsDisposed)
+    End Sub
+
+    <Fact>
+    Sub UnpinnedLoginFadesWhileThePointerIsOutsidePinnedStaysSolid()
+        Dim login As Quarenia.Login = Filled("", "")
+        Click(login, "FlatButton1_Click")
+        Assert.False(login.TopMost)
+        Click(login, "timer1_Tick")
+        Assert.Equal(0.95, login.Opacity, 2)
+        Click(login, "FlatButton1_Click")
+        Assert.True(login.TopMost)
+        Click(login, "timer1_Tick")
+        Assert.Equal(1.0, login.Opacity, 2)
+    End Sub
+
+    <Fact>
+    Sub SignUpAndForgotPasswordOpenTheBrowser()
+        Dim login As Quarenia.Login = Filled("", "")
+        Run(login, "LinkLabel2_LinkClicked", Nothing, Nothing)
+        Run(login, "LinkLabel1_LinkClicked", Nothing, Nothing)
+        Pump(Function() Browsed().Contains("http://www.sync-portal.example/forgot"))
+        Assert.Contains("http://www.sync-portal.example/register", Browsed())
     End Sub
 End Class

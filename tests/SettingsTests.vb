@@ -5,19 +5,80 @@ Public Class SettingsTests
         Fresh()
     End Sub
 
+    ''' <summary>
+    ''' Shows Settings on the given tab, as a user picks it.
+    ''' </summary>
+    Private Function Opened(tab As Integer) As Quarenia.Settings
+        Dim settings As Quarenia.Settings = Forms.Settings
+        settings.Show()
+        settings.ITalk_TabControl1.SelectedIndex = tab
+        Return settings
+    End Function
+
     Private Function RunValue() As Object
         Return Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValue("StartupExample")
     End Function
 
     <Fact>
     Sub StartupBoxWritesAndRemovesTheRunValue()
-        Dim settings As Quarenia.Settings = Forms.Settings
-        settings.Show()
+        Dim settings As Quarenia.Settings = Opened(0)
         Run(settings.CheckBox1, "OnClick", EventArgs.Empty)
         Assert.True(Saved.STARTUP)
         Assert.NotNull(RunValue())
         Run(settings.CheckBox1, "OnClick", EventArgs.Empty)
         Assert.False(Saved.STARTUP)
         Assert.Null(RunValue())
+    End Sub
+
+    <Fact>
+    Sub ExactlyOneNotificationPositionStaysChosen()
+        Dim settings As Quarenia.Settings = Opened(5)
+        Run(settings.JbButton1, "OnClick", EventArgs.Empty)
+        Assert.True(Saved.LEFTTOP)
+        Assert.False(Saved.RIGHTBOTTOM)
+        Run(settings.JbButton1, "OnClick", EventArgs.Empty)
+        Assert.True(Saved.LEFTTOP)
+    End Sub
+
+    <Fact>
+    Sub ProxyHostAndPortAreEditableOnlyWithYourOwnProxy()
+        Dim settings As Quarenia.Settings = Opened(3)
+        Assert.False(settings.WatermarkTextBox1.Enabled)
+        settings.RadioButton4.Checked = True
+        Assert.True(settings.WatermarkTextBox1.Enabled)
+        Assert.True(settings.WatermarkTextBox2.Enabled)
+        Assert.True(Saved.ENABLEPROXY)
+        settings.RadioButton3.Checked = True
+        Assert.False(settings.WatermarkTextBox2.Enabled)
+    End Sub
+
+    <Fact>
+    Sub ApplySavesTheSettingsAndCloses()
+        Dim settings As Quarenia.Settings = Opened(0)
+        settings.CheckBox4.Checked = True
+        Click(settings, "FlatButton10_Click")
+        Assert.True(settings.IsDisposed)
+        Saved.Reload()
+        Assert.True(Saved.COPYLINK)
+    End Sub
+
+    <Fact>
+    Sub UpdateCheckTellsUpToDateOrOffersTheNewVersion()
+        Dim versionfile As String = Path.Combine(Environment.GetEnvironmentVariable("QUARENIA_STUBS"), "version.txt")
+        Dim served As String = File.ReadAllText(versionfile)
+        Try
+            Dim settings As Quarenia.Settings = Opened(6)
+            File.WriteAllText(versionfile, Application.ProductVersion)
+            Click(settings, "Label10_Click")
+            Assert.True(settings.Label7.Visible)
+            Assert.False(settings.LinkLabel1.Visible)
+            File.WriteAllText(versionfile, "9.0.0.0")
+            Click(settings, "Label10_Click")
+            Assert.True(settings.LinkLabel1.Visible)
+            Run(settings, "LinkLabel1_LinkClicked", Nothing, Nothing)
+            Pump(Function() Browsed().Contains("https://vendor.example/app/setup.exe"))
+        Finally
+            File.WriteAllText(versionfile, served)
+        End Try
     End Sub
 End Class

@@ -21,7 +21,9 @@ Module Ui
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
             form.Dispose()
         Next
+        Forms.Main = Nothing
         Saved.Reset()
+        Cursor.Position = Point.Empty
     End Sub
 
     Public Sub LogIn()
@@ -50,6 +52,22 @@ Module Ui
     Public Sub Click(target As Object, handler As String)
         Run(target, handler, Nothing, EventArgs.Empty)
     End Sub
+
+    ''' <summary>
+    ''' Closes the modal Errormsg when it shows, as its close button would without ending the
+    ''' program, and tells whether it showed.
+    ''' </summary>
+    Public Function WatchErrormsg() As Func(Of Boolean)
+        Dim shown As Boolean = False
+        Dim watch As New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+        AddHandler watch.Tick, Sub()
+                                   For Each dialog In Application.OpenForms.OfType(Of Quarenia.Errormsg)().ToList()
+                                       shown = True
+                                       dialog.Close()
+                                   Next
+                               End Sub
+        Return Function() shown
+    End Function
 
     Public Function Browsed() As String()
         Return If(File.Exists(BrowserLog), File.ReadAllLines(BrowserLog), New String() {})

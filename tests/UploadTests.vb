@@ -1,0 +1,55 @@
+Public Class UploadTests
+    Sub New()
+        Fresh()
+        LogIn()
+    End Sub
+
+    Private Function Dropped(image As String) As Quarenia.Uploadanyimage
+        Dim upload As Quarenia.Uploadanyimage = Forms.Uploadanyimage
+        upload.Show()
+        Dim data As New DataObject(DataFormats.FileDrop, New String() {image})
+        Run(upload, "Form1_DragDrop", upload, New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Return upload
+    End Function
+
+    Private Function Made(name As String, format As Imaging.ImageFormat) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), name)
+        Using image As New Bitmap(64, 48)
+            image.SetPixel(3, 4, Color.Red)
+            image.Save(file, format)
+        End Using
+        Return file
+    End Function
+
+    <Fact>
+    Sub DroppedPngIsUploadedByteForByteAndItsLinkCopied()
+        Saved.COPYLINK = True
+        Dim image As String = Made("upload.png", Imaging.ImageFormat.Png)
+        Dim upload As Quarenia.Uploadanyimage = Dropped(image)
+        Assert.Equal(image, upload.Label1.Text)
+        Assert.True(upload.FlatButton3.Visible)
+        Click(upload, "FlatButton3_Click")
+        Pump(Function() Saved.IMAGELURL <> "" AndAlso Clipboard.GetText() = Saved.IMAGELURL)
+        Assert.Equal(File.ReadAllBytes(image), File.ReadAllBytes(NewestStored()))
+        Assert.StartsWith("https://imagehost.example/", Saved.IMAGELURL)
+    End Sub
+
+    <Fact>
+    Sub GoogleUploadsWithTheDirectLinkAndOpensTheSearch()
+        Dim image As String = Made("upload.jpg", Imaging.ImageFormat.Jpeg)
+        Click(Dropped(image), "FlatButton4_Click")
+        Pump(Function() Browsed().Any(Function(url) url.Contains("searchbyimage")))
+        Assert.Equal(File.ReadAllBytes(image), File.ReadAllBytes(NewestStored()))
+        Assert.Matches("^https://imagehost\.example/images/\w+\.jpg$", Saved.IMGURURL)
+        Assert.Contains(Uri.EscapeDataString(Saved.IMGURURL), Browsed().Last())
+    End Sub
+
+    <Fact>
+    Sub RefusedUploadShowsErrormsg()
+        Saved.USERPASSWORD = "wrong"
+        Dim shown As Func(Of Boolean) = WatchErrormsg()
+        Click(Dropped(Made("refused.png", Imaging.ImageFormat.Png)), "FlatButton3_Click")
+        Pump(shown)
+        Assert.Equal("There was something wrong", Saved.IMAGELURL)
+    End Sub
+End Class
