@@ -70,8 +70,11 @@ Partial Class Main
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(120, 40)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Location = New System.Drawing.Point(-2000, -2000)
         Me.Name = "Main"
+        Me.Opacity = 0R
         Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Quarenia"
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.ResumeLayout(False)

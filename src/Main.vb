@@ -6,9 +6,13 @@ Public Class Main
     Private Const WM_HOTKEY As Integer = &H312
     Private Const PrintScreenHotkey As Integer = 1
 
+    ''' <summary>
+    ''' The first show loads the form once, transparent and off the screen, then hides it: timers of
+    ''' the program's forms tick only once its main form has loaded.
+    ''' </summary>
     Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
         If Not IsHandleCreated Then
-            CreateHandle()
+            MyBase.SetVisibleCore(True)
             Settings.RegisterHotKey(Handle, PrintScreenHotkey, 0, Keys.PrintScreen)
             If My.Settings.LOGGED Then
                 NotifyIcon1.Visible = True

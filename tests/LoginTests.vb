@@ -42,16 +42,26 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Sub UnpinnedLoginFadesWhileThePointerIsOutsidePinnedStaysSolid()
+    Sub PinnedLoginStaysSolidWhileThePointerIsOutside()
         Dim login As Quarenia.Login = Filled("", "")
-        Click(login, "FlatButton1_Click")
-        Assert.False(login.TopMost)
-        Click(login, "timer1_Tick")
-        Assert.Equal(0.95, login.Opacity, 2)
-        Click(login, "FlatButton1_Click")
-        Assert.True(login.TopMost)
+        login.Opacity = 0.5
         Click(login, "timer1_Tick")
         Assert.Equal(1.0, login.Opacity, 2)
+        Assert.True(login.TopMost)
+    End Sub
+
+    <Fact>
+    Sub UnpinnedLoginFadesAwayAndEndsTheProgram()
+        Dim login As Quarenia.Login = Forms.Login
+        Click(login, "FlatButton1_Click")
+        Assert.False(login.TopMost)
+        Dim main As Quarenia.Main = Forms.Main
+        Dim started As Date = Date.Now
+        Using guard As New Threading.Timer(Sub() main.BeginInvoke(New Action(AddressOf Application.ExitThread)), Nothing, 20000, -1)
+            Application.Run(New ApplicationContext(main))
+        End Using
+        Assert.True(login.Opacity <= 0)
+        Assert.InRange((Date.Now - started).TotalSeconds, 4, 15)
     End Sub
 
     <Fact>
