@@ -46,6 +46,24 @@ Public Class Main
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Application.Exit, as Errormsg calls it from its modal loop, hides the tray icon. Under Mono that
+    ''' modal loop takes the quit for itself, and a quit meant for a closed main form is lost, so the
+    ''' program's own loop is ended a moment later, once every form is closed.
+    ''' </summary>
+    Private Sub Main_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.ApplicationExitCall Then
+            NotifyIcon1.Visible = False
+            Dim ui As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+            Task.Delay(200).ContinueWith(Sub() ui.Post(Sub(state)
+                                                           If Application.OpenForms.Count = 0 Then
+                                                               My.Application.ApplicationContext.MainForm = Nothing
+                                                               Application.ExitThread()
+                                                           End If
+                                                       End Sub, Nothing))
+        End If
+    End Sub
+
     Private Sub Main_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Settings.UnregisterHotKey(Handle, PrintScreenHotkey)
         NotifyIcon1.Visible = False
