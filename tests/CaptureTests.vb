@@ -28,6 +28,15 @@ Public Class CaptureTests
     End Function
 
     <Fact>
+    Sub PrintScreenHotkeyStartsARegionCapture()
+        Dim main As Quarenia.Main = Forms.Main
+        main.Show()
+        Run(main, "WndProc", Message.Create(main.Handle, &H312, New IntPtr(1), IntPtr.Zero))
+        Assert.True(Forms.Captureregion.Visible)
+        Assert.True(Forms.Capturemenu.Visible)
+    End Sub
+
+    <Fact>
     Sub DraggingSelectsARegionShowsThePaintToolsAndEscEndsTheCapture()
         Dim capture As Quarenia.Captureregion = Forms.Captureregion
         capture.Show()
