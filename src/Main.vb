@@ -56,7 +56,7 @@ Public Class Main
             NotifyIcon1.Visible = False
             Dim ui As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
             Task.Delay(200).ContinueWith(Sub() ui.Post(Sub(state)
-                                                           If Application.OpenForms.Count = 0 Then
+                                                           If Application.OpenForms.Count = 0 AndAlso My.Application.ApplicationContext.MainForm Is Me Then
                                                                My.Application.ApplicationContext.MainForm = Nothing
                                                                Application.ExitThread()
                                                            End If

@@ -1,7 +1,4 @@
 Public Class LoginTests
-    Sub New()
-        Fresh()
-    End Sub
 
     Private Function Filled(user As String, password As String) As Quarenia.Login
         Dim login As Quarenia.Login = Forms.Login
@@ -13,63 +10,75 @@ Public Class LoginTests
 
     <Fact>
     Sub GoodUserClosesLoginShowsTrayAndSavesTheHashedPassword()
-        Dim login As Quarenia.Login = Filled("demo", "demo")
-        Click(login, "FlatButton4_Click")
-        Pump(Function() Saved.LOGGED)
-        Assert.True(login.IsDisposed)
-        Assert.True(Forms.Main.NotifyIcon1.Visible)
-        Assert.Equal("demo", Saved.USERID)
-        Assert.Equal("89e495e7941cf9e40e6980d14a16bf023ccd4c91", Saved.USERPASSWORD)
-        Assert.True(Application.OpenForms.OfType(Of Quarenia.Tutorial)().Any())
-        Assert.False(Saved.FIRSTRUN)
+        OnUi(Sub()
+            Dim login As Quarenia.Login = Filled("demo", "demo")
+            Click(login, "FlatButton4_Click")
+            Pump(Function() Saved.LOGGED)
+            Assert.True(login.IsDisposed)
+            Assert.True(Forms.Main.NotifyIcon1.Visible)
+            Assert.Equal("demo", Saved.USERID)
+            Assert.Equal("89e495e7941cf9e40e6980d14a16bf023ccd4c91", Saved.USERPASSWORD)
+            Assert.True(Application.OpenForms.OfType(Of Quarenia.Tutorial)().Any())
+            Assert.False(Saved.FIRSTRUN)
+        End Sub)
     End Sub
 
     <Fact>
     Sub LaterLoginShowsNoTutorial()
-        Saved.FIRSTRUN = False
-        Click(Filled("demo", "demo"), "FlatButton4_Click")
-        Pump(Function() Saved.LOGGED)
-        Assert.Empty(Application.OpenForms.OfType(Of Quarenia.Tutorial)())
+        OnUi(Sub()
+            Saved.FIRSTRUN = False
+            Click(Filled("demo", "demo"), "FlatButton4_Click")
+            Pump(Function() Saved.LOGGED)
+            Assert.Empty(Application.OpenForms.OfType(Of Quarenia.Tutorial)())
+        End Sub)
     End Sub
 
     <Fact>
     Sub EnterWithAWrongPasswordShowsWrongUserInformation()
-        Dim login As Quarenia.Login = Filled("demo", "wrong")
-        Run(login, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-        Pump(Function() login.Label4.Visible)
-        Assert.False(Saved.LOGGED)
-        Assert.False(login.IsDisposed)
+        OnUi(Sub()
+            Dim login As Quarenia.Login = Filled("demo", "wrong")
+            Run(login, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Pump(Function() login.Label4.Visible)
+            Assert.False(Saved.LOGGED)
+            Assert.False(login.IsDisposed)
+        End Sub)
     End Sub
 
     <Fact>
     Sub PinnedLoginStaysSolidWhileThePointerIsOutside()
-        Dim login As Quarenia.Login = Filled("", "")
-        login.Opacity = 0.5
-        Click(login, "timer1_Tick")
-        Assert.Equal(1.0, login.Opacity, 2)
-        Assert.True(login.TopMost)
+        OnUi(Sub()
+            Dim login As Quarenia.Login = Filled("", "")
+            login.Opacity = 0.5
+            Click(login, "timer1_Tick")
+            Assert.Equal(1.0, login.Opacity, 2)
+            Assert.True(login.TopMost)
+        End Sub)
     End Sub
 
     <Fact>
     Sub UnpinnedLoginFadesAwayAndEndsTheProgram()
-        Dim login As Quarenia.Login = Forms.Login
-        Click(login, "FlatButton1_Click")
-        Assert.False(login.TopMost)
-        Dim main As Quarenia.Main = Forms.Main
-        Dim started As Date = Date.Now
-        Using guard As New Threading.Timer(Sub() main.BeginInvoke(New Action(AddressOf Application.ExitThread)), Nothing, 20000, -1)
-            Application.Run(New ApplicationContext(main))
-        End Using
-        Assert.True(login.Opacity <= 0)
-        Assert.InRange((Date.Now - started).TotalSeconds, 4, 15)
+        OnUi(Sub()
+            Dim login As Quarenia.Login = Forms.Login
+            Click(login, "FlatButton1_Click")
+            Assert.False(login.TopMost)
+            Dim main As Quarenia.Main = Forms.Main
+            Dim started As Date = Date.Now
+            Using guard As New Threading.Timer(Sub() main.BeginInvoke(New Action(AddressOf Application.ExitThread)), Nothing, 20000, -1)
+                Application.Run(New ApplicationContext(main))
+            End Using
+            Assert.True(login.Opacity <= 0)
+            Assert.InRange((Date.Now - started).TotalSeconds, 4, 15)
+        End Sub)
     End Sub
 
     <Fact>
     Sub SignUpAndForgotPasswordOpenTheBrowser()
-        Dim login As Quarenia.Login = Filled("", "")
-        Run(login, "LinkLabel2_LinkClicked", Nothing, Nothing)
-        Run(login, "LinkLabel1_LinkClicked", Nothing, Nothing)
-        Pump(Function() Browsed().Contains("http://www.sync-portal.example/forgot"))
-        Assert.Contains("http://www.sync-portal.example/register", Browsed())
+        OnUi(Sub()
+            Dim login As Quarenia.Login = Filled("", "")
+            Run(login, "LinkLabel2_LinkClicked", Nothing, Nothing)
+            Run(login, "LinkLabel1_LinkClicked", Nothing, Nothing)
+            Pump(Function() Browsed().Contains("http://www.sync-portal.example/forgot"))
+            Assert.Contains("http://www.sync-portal.example/register", Browsed())
+        End Sub)
     End Sub
 End Class

@@ -1,9 +1,6 @@
 Imports Microsoft.Win32
 
 Public Class SettingsTests
-    Sub New()
-        Fresh()
-    End Sub
 
     ''' <summary>
     ''' Shows Settings on the given tab, as a user picks it.
@@ -21,64 +18,76 @@ Public Class SettingsTests
 
     <Fact>
     Sub StartupBoxWritesAndRemovesTheRunValue()
-        Dim settings As Quarenia.Settings = Opened(0)
-        Run(settings.CheckBox1, "OnClick", EventArgs.Empty)
-        Assert.True(Saved.STARTUP)
-        Assert.NotNull(RunValue())
-        Run(settings.CheckBox1, "OnClick", EventArgs.Empty)
-        Assert.False(Saved.STARTUP)
-        Assert.Null(RunValue())
+        OnUi(Sub()
+            Dim settings As Quarenia.Settings = Opened(0)
+            Run(settings.CheckBox1, "OnClick", EventArgs.Empty)
+            Assert.True(Saved.STARTUP)
+            Assert.NotNull(RunValue())
+            Run(settings.CheckBox1, "OnClick", EventArgs.Empty)
+            Assert.False(Saved.STARTUP)
+            Assert.Null(RunValue())
+        End Sub)
     End Sub
 
     <Fact>
     Sub ExactlyOneNotificationPositionStaysChosen()
-        Dim settings As Quarenia.Settings = Opened(5)
-        Run(settings.JbButton1, "OnClick", EventArgs.Empty)
-        Assert.True(Saved.LEFTTOP)
-        Assert.False(Saved.RIGHTBOTTOM)
-        Run(settings.JbButton1, "OnClick", EventArgs.Empty)
-        Assert.True(Saved.LEFTTOP)
+        OnUi(Sub()
+            Dim settings As Quarenia.Settings = Opened(5)
+            Run(settings.JbButton1, "OnClick", EventArgs.Empty)
+            Assert.True(Saved.LEFTTOP)
+            Assert.False(Saved.RIGHTBOTTOM)
+            Run(settings.JbButton1, "OnClick", EventArgs.Empty)
+            Assert.True(Saved.LEFTTOP)
+        End Sub)
     End Sub
 
     <Fact>
     Sub ProxyHostAndPortAreEditableOnlyWithYourOwnProxy()
-        Dim settings As Quarenia.Settings = Opened(3)
-        Assert.False(settings.WatermarkTextBox1.Enabled)
-        settings.RadioButton4.Checked = True
-        Assert.True(settings.WatermarkTextBox1.Enabled)
-        Assert.True(settings.WatermarkTextBox2.Enabled)
-        Assert.True(Saved.ENABLEPROXY)
-        settings.RadioButton3.Checked = True
-        Assert.False(settings.WatermarkTextBox2.Enabled)
+        OnUi(Sub()
+            Dim settings As Quarenia.Settings = Opened(3)
+            Assert.False(settings.WatermarkTextBox1.Enabled)
+            settings.RadioButton4.Checked = True
+            Assert.True(settings.WatermarkTextBox1.Enabled)
+            Assert.True(settings.WatermarkTextBox2.Enabled)
+            Assert.True(Saved.ENABLEPROXY)
+            settings.RadioButton3.Checked = True
+            Assert.False(settings.WatermarkTextBox2.Enabled)
+        End Sub)
     End Sub
 
     <Fact>
     Sub ApplySavesTheSettingsAndCloses()
-        Dim settings As Quarenia.Settings = Opened(0)
-        settings.CheckBox4.Checked = True
-        Click(settings, "FlatButton10_Click")
-        Assert.True(settings.IsDisposed)
-        Saved.Reload()
-        Assert.True(Saved.COPYLINK)
+        OnUi(Sub()
+            Dim settings As Quarenia.Settings = Opened(0)
+            settings.CheckBox4.Checked = True
+            Click(settings, "FlatButton10_Click")
+            Assert.True(settings.IsDisposed)
+            Saved.Reload()
+            Assert.True(Saved.COPYLINK)
+        End Sub)
     End Sub
 
     <Fact>
     Sub UpdateCheckTellsUpToDateOrOffersTheNewVersion()
-        Dim versionfile As String = Path.Combine(Environment.GetEnvironmentVariable("QUARENIA_STUBS"), "version.txt")
-        Dim served As String = File.ReadAllText(versionfile)
-        Try
-            Dim settings As Quarenia.Settings = Opened(6)
-            File.WriteAllText(versionfile, Application.ProductVersion)
-            Click(settings, "Label10_Click")
-            Assert.True(settings.Label7.Visible)
-            Assert.False(settings.LinkLabel1.Visible)
-            File.WriteAllText(versionfile, "9.0.0.0")
-            Click(settings, "Label10_Click")
-            Assert.True(settings.LinkLabel1.Visible)
-            Run(settings, "LinkLabel1_LinkClicked", Nothing, Nothing)
-            Pump(Function() Browsed().Contains("https://vendor.example/app/setup.exe"))
-        Finally
-            File.WriteAllText(versionfile, served)
-        End Try
+        OnUi(Sub()
+            Dim versionfile As String = Path.Combine(Environment.GetEnvironmentVariable("QUARENIA_STUBS"), "version.txt")
+            Dim served As String = File.ReadAllText(versionfile)
+            Dim failed As Func(Of Boolean) = WatchErrormsg()
+            Try
+                Dim settings As Quarenia.Settings = Opened(6)
+                File.WriteAllText(versionfile, Application.ProductVersion)
+                Click(settings, "Label10_Click")
+                Assert.True(settings.Label7.Visible)
+                Assert.False(settings.LinkLabel1.Visible)
+                File.WriteAllText(versionfile, "9.0.0.0")
+                Click(settings, "Label10_Click")
+                Assert.True(settings.LinkLabel1.Visible)
+                Run(settings, "LinkLabel1_LinkClicked", Nothing, Nothing)
+                Pump(Function() Browsed().Contains("https://vendor.example/app/setup.exe"))
+                Assert.False(failed())
+            Finally
+                File.WriteAllText(versionfile, served)
+            End Try
+        End Sub)
     End Sub
 End Class

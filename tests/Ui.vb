@@ -8,7 +8,14 @@ Imports System.Threading
 ''' thread, handlers raised through their names, and awaits resumed by pumping the message loop.
 ''' </summary>
 Module Ui
-    Public ReadOnly Forms As Quarenia.My.MyProject.MyForms = Quarenia.My.MyProject.Forms
+    ''' <summary>
+    ''' The default form instances of the calling thread, as the program's code reaches them.
+    ''' </summary>
+    Public ReadOnly Property Forms As Quarenia.My.MyProject.MyForms
+        Get
+            Return Quarenia.My.MyProject.Forms
+        End Get
+    End Property
     Public ReadOnly Saved As Quarenia.My.MySettings = Quarenia.My.MySettings.Default
     Public ReadOnly Store As String = Path.Combine(Environment.GetEnvironmentVariable("QUARENIA_STUBS"), "out", "store")
     Public ReadOnly BrowserLog As String = Environment.GetEnvironmentVariable("QUARENIA_BROWSER_LOG")
@@ -22,8 +29,45 @@ Module Ui
             form.Dispose()
         Next
         Forms.Main = Nothing
+        If Watch IsNot Nothing Then Watch.Dispose()
         Saved.Reset()
         Cursor.Position = Point.Empty
+    End Sub
+
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly UiThread As Thread = StartUiThread()
+
+    Private Function StartUiThread() As Thread
+        Dim thread As New Thread(Sub()
+                                     For Each item As Action In Work.GetConsumingEnumerable()
+                                         item()
+                                     Next
+                                 End Sub) With {.IsBackground = True}
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+        Return thread
+    End Function
+
+    ''' <summary>
+    ''' Runs a test on the one thread that owns every form of the tests, as the program's forms share
+    ''' its one UI thread, after Fresh.
+    ''' </summary>
+    Public Sub OnUi(body As Action)
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim()
+            Work.Add(Sub()
+                         Try
+                             Fresh()
+                             body()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
     Public Sub LogIn()
@@ -53,14 +97,16 @@ Module Ui
         Run(target, handler, Nothing, EventArgs.Empty)
     End Sub
 
+    Private Watch As Windows.Forms.Timer
+
     ''' <summary>
     ''' Closes the modal Errormsg when it shows, as its close button would without ending the
     ''' program, and tells whether it showed.
     ''' </summary>
     Public Function WatchErrormsg() As Func(Of Boolean)
         Dim shown As Boolean = False
-        Dim watch As New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
-        AddHandler watch.Tick, Sub()
+        Watch = New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+        AddHandler Watch.Tick, Sub()
                                    For Each dialog In Application.OpenForms.OfType(Of Quarenia.Errormsg)().ToList()
                                        shown = True
                                        dialog.Close()
@@ -73,7 +119,10 @@ Module Ui
         Return If(File.Exists(BrowserLog), File.ReadAllLines(BrowserLog), New String() {})
     End Function
 
-    Public Function NewestStored() As String
-        Return New DirectoryInfo(Store).GetFiles().OrderBy(Function(f) f.LastWriteTimeUtc).Last().FullName
+    ''' <summary>
+    ''' The file the stand-in stored for an upload, found by the upload's link.
+    ''' </summary>
+    Public Function Stored(link As String) As String
+        Return Directory.GetFiles(Store, Path.GetFileNameWithoutExtension(New Uri(link).AbsolutePath) & ".*").Single()
     End Function
 End Module

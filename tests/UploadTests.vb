@@ -1,9 +1,4 @@
 Public Class UploadTests
-    Sub New()
-        Fresh()
-        LogIn()
-    End Sub
-
     Private Function Dropped(image As String) As Quarenia.Uploadanyimage
         Dim upload As Quarenia.Uploadanyimage = Forms.Uploadanyimage
         upload.Show()
@@ -23,33 +18,42 @@ Public Class UploadTests
 
     <Fact>
     Sub DroppedPngIsUploadedByteForByteAndItsLinkCopied()
-        Saved.COPYLINK = True
-        Dim image As String = Made("upload.png", Imaging.ImageFormat.Png)
-        Dim upload As Quarenia.Uploadanyimage = Dropped(image)
-        Assert.Equal(image, upload.Label1.Text)
-        Assert.True(upload.FlatButton3.Visible)
-        Click(upload, "FlatButton3_Click")
-        Pump(Function() Saved.IMAGELURL <> "" AndAlso Clipboard.GetText() = Saved.IMAGELURL)
-        Assert.Equal(File.ReadAllBytes(image), File.ReadAllBytes(NewestStored()))
-        Assert.StartsWith("https://imagehost.example/", Saved.IMAGELURL)
+        OnUi(Sub()
+            LogIn()
+            Saved.COPYLINK = True
+            Dim image As String = Made("upload.png", Imaging.ImageFormat.Png)
+            Dim upload As Quarenia.Uploadanyimage = Dropped(image)
+            Assert.Equal(image, upload.Label1.Text)
+            Assert.True(upload.FlatButton3.Visible)
+            Click(upload, "FlatButton3_Click")
+            Pump(Function() Saved.IMAGELURL <> "" AndAlso Clipboard.GetText() = Saved.IMAGELURL)
+            Assert.Equal(File.ReadAllBytes(image), File.ReadAllBytes(Stored(Saved.IMAGELURL)))
+            Assert.StartsWith("https://imagehost.example/", Saved.IMAGELURL)
+        End Sub)
     End Sub
 
     <Fact>
     Sub GoogleUploadsWithTheDirectLinkAndOpensTheSearch()
-        Dim image As String = Made("upload.jpg", Imaging.ImageFormat.Jpeg)
-        Click(Dropped(image), "FlatButton4_Click")
-        Pump(Function() Browsed().Any(Function(url) url.Contains("searchbyimage")))
-        Assert.Equal(File.ReadAllBytes(image), File.ReadAllBytes(NewestStored()))
-        Assert.Matches("^https://imagehost\.example/images/\w+\.jpg$", Saved.IMGURURL)
-        Assert.Contains(Uri.EscapeDataString(Saved.IMGURURL), Browsed().Last())
+        OnUi(Sub()
+            LogIn()
+            Dim image As String = Made("upload.jpg", Imaging.ImageFormat.Jpeg)
+            Click(Dropped(image), "FlatButton4_Click")
+            Pump(Function() Browsed().Any(Function(url) url.Contains("searchbyimage")))
+            Assert.Matches("^https://imagehost\.example/images/\w+\.jpg$", Saved.IMGURURL)
+            Assert.Equal(File.ReadAllBytes(image), File.ReadAllBytes(Stored(Saved.IMGURURL)))
+            Assert.Contains(Uri.EscapeDataString(Saved.IMGURURL), Browsed().Last())
+        End Sub)
     End Sub
 
     <Fact>
     Sub RefusedUploadShowsErrormsg()
-        Saved.USERPASSWORD = "wrong"
-        Dim shown As Func(Of Boolean) = WatchErrormsg()
-        Click(Dropped(Made("refused.png", Imaging.ImageFormat.Png)), "FlatButton3_Click")
-        Pump(shown)
-        Assert.Equal("There was something wrong", Saved.IMAGELURL)
+        OnUi(Sub()
+            LogIn()
+            Saved.USERPASSWORD = "wrong"
+            Dim shown As Func(Of Boolean) = WatchErrormsg()
+            Click(Dropped(Made("refused.png", Imaging.ImageFormat.Png)), "FlatButton3_Click")
+            Pump(shown)
+            Assert.Equal("There was something wrong", Saved.IMAGELURL)
+        End Sub)
     End Sub
 End Class
