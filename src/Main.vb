@@ -1,5 +1,5 @@
 ''' <summary>
-''' The tray part of the program. The form itself never shows: it owns NotifyIcon1 and its menu,
+''' The tray part of the program. The form itself stays out of sight: it owns NotifyIcon1 and its menu,
 ''' registers Print Screen for a region capture and, at start, shows Login when no user is logged in.
 ''' </summary>
 Public Class Main
