@@ -80,6 +80,15 @@ Public Class Captureregion
         g.ResetClip()
     End Sub
 
+    ''' <summary>
+    ''' Draws the picked shape into the picture that Send uploads.
+    ''' </summary>
+    Private Sub drawintopicture()
+        Using g As Graphics = Graphics.FromImage(screenshot)
+            drawshape(g)
+        End Using
+    End Sub
+
     Private Sub Captureregion_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Capturemenu.allowshowdisplay = True
         Capturemenu.Show()
@@ -99,9 +108,7 @@ Public Class Captureregion
     Private Sub Captureregion_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         If drawing AndAlso Painttools.shape = ShapeTypes.FreeHand Then
             dragend = e.Location
-            Using g As Graphics = Graphics.FromImage(screenshot)
-                drawshape(g)
-            End Using
+            drawintopicture()
             dragstart = e.Location
             Invalidate()
         ElseIf drawing OrElse selecting Then
@@ -115,9 +122,7 @@ Public Class Captureregion
         dragend = e.Location
         If drawing Then
             drawing = False
-            Using g As Graphics = Graphics.FromImage(screenshot)
-                drawshape(g)
-            End Using
+            drawintopicture()
             Invalidate()
         ElseIf selecting Then
             selecting = False

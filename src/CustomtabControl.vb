@@ -5,6 +5,8 @@
 Public Class CustomtabControl
     Inherits TabControl
 
+    Private ReadOnly CaptionFont As New Font("Segoe UI", 9)
+
     Sub New()
         DrawMode = TabDrawMode.OwnerDrawFixed
     End Sub
@@ -15,7 +17,7 @@ Public Class CustomtabControl
         Using brush As New SolidBrush(fill), sf As New StringFormat With {.LineAlignment = StringAlignment.Center}
             e.Graphics.FillRectangle(brush, e.Bounds)
             Dim textrect As New RectangleF(e.Bounds.X + 14, e.Bounds.Y, e.Bounds.Width - 14, e.Bounds.Height)
-            e.Graphics.DrawString(TabPages(e.Index).Text, New Font("Segoe UI", 9), Brushes.White, textrect, sf)
+            e.Graphics.DrawString(TabPages(e.Index).Text, CaptionFont, Brushes.White, textrect, sf)
         End Using
     End Sub
 End Class
