@@ -134,13 +134,13 @@ Public Class Login
                                                Try
                                                    Dim wC As New WebClient
                                                    Using wC.OpenRead("http://www.google.com")
-                                                       If Settings.RadioButton4.Checked Then
+                                                       If My.Settings.ENABLEPROXY Then
                                                            If My.Settings.PHOST = "" Or My.Settings.PPORT = "" Then
                                                                wC.Proxy = Nothing
                                                            Else
                                                                wC.Proxy = New WebProxy(My.Settings.PHOST & ":" & My.Settings.PPORT)
                                                            End If
-                                                       ElseIf Settings.RadioButton3.Checked Then
+                                                       ElseIf My.Settings.DISABLEPROXY Then
                                                            wC.Proxy = Nothing
                                                        End If
                                                        Dim Data As New NameValueCollection

@@ -215,16 +215,16 @@ Public Class Uploadanyimage
 
                                                         Dim cp As New WebClient
                                                         Using cp.OpenRead("http://www.google.com")
-                                                            ' With neither radio button checked, WebClient keeps
-                                                            ' its default proxy. RadioButton4 with an empty host
+                                                            ' With neither proxy setting on, WebClient keeps
+                                                            ' its default proxy. ENABLEPROXY with an empty host
                                                             ' or port also means no proxy.
-                                                            If Settings.RadioButton4.Checked Then
+                                                            If My.Settings.ENABLEPROXY Then
                                                                 If My.Settings.PHOST = "" Or My.Settings.PPORT = "" Then
                                                                     cp.Proxy = Nothing
                                                                 Else
                                                                     cp.Proxy = New WebProxy(My.Settings.PHOST + ":" + My.Settings.PPORT)
                                                                 End If
-                                                            ElseIf Settings.RadioButton3.Checked Then
+                                                            ElseIf My.Settings.DISABLEPROXY Then
                                                                 cp.Proxy = Nothing
                                                             End If
 

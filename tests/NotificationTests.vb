@@ -70,4 +70,54 @@ Public Class NotificationTests
             Assert.True(notification.IsDisposed)
         End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Answers the print dialog with OK and the preview with its print button, then closes it, as a
+    ''' user does; the printer's stand-in writes the page as a PDF in the job owner's PDF folder.
+    ''' </summary>
+    <Fact>
+    Sub PrintRowPrintsTheImageCentredOnItsPage()
+        OnUi(Sub()
+            Prepare()
+            Using image As New Bitmap(300, 300)
+                Graphics.FromImage(image).Clear(Color.Red)
+                image.Save(Saved.IMAGE)
+            End Using
+            Dim folder As String = Environment.GetEnvironmentVariable("QUARENIA_PDF")
+            Dim before As String() = If(Directory.Exists(folder), Directory.GetFiles(folder), New String() {})
+            Dim printed As Boolean = False
+            Dim answer As New Windows.Forms.Timer With {.Interval = 200, .Enabled = True}
+            AddHandler answer.Tick, Sub()
+                                        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                            If TypeOf dialog Is PrintPreviewDialog AndAlso printed Then
+                                                dialog.Close()
+                                            ElseIf TypeOf dialog Is PrintPreviewDialog Then
+                                                Dim tools As ToolBar = dialog.Controls.OfType(Of ToolBar)().Single()
+                                                Run(dialog, "OnClickToolBarButton", tools, New ToolBarButtonClickEventArgs(tools.Buttons(0)))
+                                                printed = True
+                                            ElseIf dialog.Modal AndAlso dialog.AcceptButton IsNot Nothing Then
+                                                dialog.AcceptButton.PerformClick()
+                                            End If
+                                        Next
+                                    End Sub
+            Dim notification As Quarenia.Notification = Forms.Notification
+            notification.Show()
+            Choose(notification.UserControl11.ListViewnotification2, 3, notification.UserControl11)
+            answer.Dispose()
+            Dim pages As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+            Pump(Function()
+                     Dim pdf As String = If(Directory.Exists(folder), Directory.GetFiles(folder).Except(before).FirstOrDefault(), Nothing)
+                     If pdf Is Nothing Then Return False
+                     Using render As Process = Process.Start(New ProcessStartInfo("pdftoppm", $"-png -r 20 ""{pdf}"" ""{pages}/page""") With {.UseShellExecute = False})
+                         render.WaitForExit()
+                         Return render.ExitCode = 0
+                     End Using
+                 End Function)
+            Using page As New Bitmap(Directory.GetFiles(pages).Single())
+                Dim centre As Color = page.GetPixel(page.Width \ 2, page.Height \ 2)
+                Dim margin As Color = page.GetPixel(page.Width \ 4, page.Height \ 4)
+                Assert.True(centre.R > 200 AndAlso centre.G < 50 AndAlso margin.G > 200, "the red image is not centred on a white page")
+            End Using
+        End Sub)
+    End Sub
 End Class

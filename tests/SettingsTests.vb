@@ -70,24 +70,19 @@ Public Class SettingsTests
     <Fact>
     Sub UpdateCheckTellsUpToDateOrOffersTheNewVersion()
         OnUi(Sub()
-            Dim versionfile As String = Path.Combine(Environment.GetEnvironmentVariable("QUARENIA_STUBS"), "version.txt")
-            Dim served As String = File.ReadAllText(versionfile)
+            Dim versionfile As String = Environment.GetEnvironmentVariable("QUARENIA_VERSION_FILE")
             Dim failed As Func(Of Boolean) = WatchErrormsg()
-            Try
-                Dim settings As Quarenia.Settings = Opened(6)
-                File.WriteAllText(versionfile, Application.ProductVersion)
-                Click(settings, "Label10_Click")
-                Assert.True(settings.Label7.Visible)
-                Assert.False(settings.LinkLabel1.Visible)
-                File.WriteAllText(versionfile, "9.0.0.0")
-                Click(settings, "Label10_Click")
-                Assert.True(settings.LinkLabel1.Visible)
-                Run(settings, "LinkLabel1_LinkClicked", Nothing, Nothing)
-                Pump(Function() Browsed().Contains("https://vendor.example/app/setup.exe"))
-                Assert.False(failed())
-            Finally
-                File.WriteAllText(versionfile, served)
-            End Try
+            Dim settings As Quarenia.Settings = Opened(6)
+            File.WriteAllText(versionfile, Application.ProductVersion)
+            Click(settings, "Label10_Click")
+            Assert.True(settings.Label7.Visible)
+            Assert.False(settings.LinkLabel1.Visible)
+            File.WriteAllText(versionfile, "9.0.0.0")
+            Click(settings, "Label10_Click")
+            Assert.True(settings.LinkLabel1.Visible)
+            Run(settings, "LinkLabel1_LinkClicked", Nothing, Nothing)
+            Pump(Function() Browsed().Contains("https://vendor.example/app/setup.exe"))
+            Assert.False(failed())
         End Sub)
     End Sub
 End Class

@@ -56,4 +56,37 @@ Public Class UploadTests
             Assert.Equal("There was something wrong", Saved.IMAGELURL)
         End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Each upload runs on a worker thread, as the program runs it, so a choice read from a Settings
+    ''' form kept per thread would stay as it was on one of them.
+    ''' </summary>
+    <Fact>
+    Sub UploadsAfterApplyingYourOwnProxyGoThroughIt()
+        OnUi(Sub()
+            LogIn()
+            Dim image As String = Made("proxy.png", Imaging.ImageFormat.Png)
+            Dim uploaded As Func(Of String) = Function()
+                                                  Dim upload As Task(Of String) = Quarenia.Uploadanyimage.UploadImage(image)
+                                                  Pump(Function() upload.IsCompleted)
+                                                  Return upload.Result
+                                              End Function
+            For Each attempt In Enumerable.Range(0, 4)
+                Assert.StartsWith("https://imagehost.example/", uploaded())
+            Next
+            Dim settings As Quarenia.Settings = Forms.Settings
+            settings.Show()
+            settings.ITalk_TabControl1.SelectedIndex = 3
+            settings.RadioButton4.Checked = True
+            settings.WatermarkTextBox1.Text = "127.0.0.1"
+            settings.WatermarkTextBox2.Text = "9"
+            Click(settings, "FlatButton10_Click")
+            For Each attempt In Enumerable.Range(0, 4)
+                Assert.Null(uploaded())
+            Next
+            Dim failed As Func(Of Boolean) = WatchErrormsg()
+            Click(Dropped(image), "FlatButton3_Click")
+            Pump(failed)
+        End Sub)
+    End Sub
 End Class
