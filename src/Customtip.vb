@@ -43,13 +43,15 @@ Public Class Customtip
         g.PixelOffsetMode = PixelOffsetMode.HighQuality
         g.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
         Dim brush = New SolidBrush(Color.FromArgb(26, 27, 28))
-        Dim font = New Font("Segoe UI;", 12, FontStyle.Regular, GraphicsUnit.Pixel)
+        Dim font = New Font("Segoe UI", 12, FontStyle.Regular, GraphicsUnit.Pixel)
         g.FillRectangle(brush, e.Bounds)
         Dim stringFormat = New StringFormat()
         stringFormat.Alignment = StringAlignment.Center
         stringFormat.LineAlignment = StringAlignment.Center
         g.DrawString(e.ToolTipText, font, Brushes.White, e.Bounds, stringFormat)
         brush.Dispose()
+        font.Dispose()
+        stringFormat.Dispose()
     End Sub
 
     ''' <summary>

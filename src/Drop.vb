@@ -9,7 +9,7 @@ Public Class Drop
         G.PixelOffsetMode = PixelOffsetMode.HighQuality
         G.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
 
-        Dim textfont As New Font("Segoe UI;", 13, FontStyle.Bold, GraphicsUnit.Pixel)
+        Dim textfont As New Font("Segoe UI", 13, FontStyle.Bold, GraphicsUnit.Pixel)
 
         ' The 12 px pen is centred on the edge. Only its inner 6 px fall inside the control.
         Dim borderpen As New Pen(Color.White, 12)
@@ -22,6 +22,9 @@ Public Class Drop
         sf.LineAlignment = StringAlignment.Center
 
         G.DrawString("DROP ANY IMAGE HERE", textfont, Brushes.White, rect, sf)
+        textfont.Dispose()
+        borderpen.Dispose()
+        sf.Dispose()
 
     End Sub
 

@@ -13,15 +13,17 @@ Public Class Errorscr
         Dim y1 As Integer = 0
         Dim iconWidth As Integer = 60
         Dim iconHeight As Integer = 52
-        Dim ft As New Font("Segoe UI;", 14, FontStyle.Bold, GraphicsUnit.Pixel)
-        Dim ft1 As New Font("Segoe UI;", 10, FontStyle.Regular, GraphicsUnit.Pixel)
+        Dim ft As New Font("Segoe UI", 14, FontStyle.Bold, GraphicsUnit.Pixel)
+        Dim ft1 As New Font("Segoe UI", 10, FontStyle.Regular, GraphicsUnit.Pixel)
         ' The strip is a fixed 145 by 169 pixels, matching the designer height, so it does not
         ' stretch when the control is resized. Text at x=160 leaves a 15-pixel gap beside it.
         g.FillRectangle(blackPen, x1, y1, 145, 169)
         ' x=42 roughly centres the 60-pixel icon in the strip: (145 - 60) / 2 = 42.5.
         g.DrawImage(icon, x, y, iconWidth, iconHeight)
-        g.DrawString("ALERT", ft, New SolidBrush(Color.White), New Point(160, 44))
-        g.DrawString("QUARENIA WENT  INTO TROUBLE CLICK OK TO CANCEL", ft1, New SolidBrush(Color.White), New Point(160, 64))
+        g.DrawString("ALERT", ft, Brushes.White, New Point(160, 44))
+        g.DrawString("QUARENIA WENT  INTO TROUBLE CLICK OK TO CANCEL", ft1, Brushes.White, New Point(160, 64))
+        ft.Dispose()
+        ft1.Dispose()
     End Sub
 
     Private Sub Imageviewimage_Load(sender As Object, e As EventArgs) Handles Me.Load

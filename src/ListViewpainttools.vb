@@ -45,10 +45,12 @@ Public Class ListViewpainttools
         Dim rec As New Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
         g.FillRectangle(fillBrush, rec)
 
-        Dim Column1font As New Font("Segoe UI;", 14, FontStyle.Regular, GraphicsUnit.Pixel)
+        Dim Column1font As New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
         Dim measure As SizeF = g.MeasureString(e.Header.Text, e.Font)
         Dim TextSize As New Size(CInt(measure.Width), CInt(measure.Width))
-        g.DrawString(e.Header.Text, Column1font, New SolidBrush(Color.White), New Point(8, 5))
+        g.DrawString(e.Header.Text, Column1font, Brushes.White, New Point(8, 5))
+        fillBrush.Dispose()
+        Column1font.Dispose()
     End Sub
     Private Sub Me_DrawItem(sender As Object, e As DrawListViewItemEventArgs) Handles Me.DrawItem
 
@@ -71,7 +73,7 @@ Public Class ListViewpainttools
             ' Every row needs an ExtraData in Tag. With no Tag, reading its fields throws.
             Dim data As ExtraData = e.Item.Tag
 
-            Dim Column2font As New Font("Segoe UI;", 12, FontStyle.Regular, GraphicsUnit.Pixel)
+            Dim Column2font As New Font("Segoe UI", 12, FontStyle.Regular, GraphicsUnit.Pixel)
             Dim nameRect2 As RectangleF = New Rectangle(e.Bounds.X + 34, e.Bounds.Y + 15, e.Bounds.Width - 35, 18)
             Dim metadateRect As RectangleF = New Rectangle(e.Bounds.X + 10, e.Bounds.Y + 15, e.Bounds.Width - 9, 18)
 
@@ -101,6 +103,8 @@ Public Class ListViewpainttools
                 e.Graphics.DrawImage(data.directionimg, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
 
             End If
+            Column2font.Dispose()
+            sf2.Dispose()
 
 
         Else
@@ -108,6 +112,7 @@ Public Class ListViewpainttools
             ' Columns other than 0 use standard drawing.
             e.DrawDefault = True
         End If
+        ItemBackground.Dispose()
 
     End Sub
 

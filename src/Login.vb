@@ -133,16 +133,16 @@ Public Class Login
         Return Await Task.Factory.StartNew(Function()
                                                Try
                                                    Dim wC As New WebClient
-                                                   Using wC.OpenRead("http://www.google.com")
-                                                       If My.Settings.ENABLEPROXY Then
-                                                           If My.Settings.PHOST = "" Or My.Settings.PPORT = "" Then
-                                                               wC.Proxy = Nothing
-                                                           Else
-                                                               wC.Proxy = New WebProxy(My.Settings.PHOST & ":" & My.Settings.PPORT)
-                                                           End If
-                                                       ElseIf My.Settings.DISABLEPROXY Then
+                                                   If My.Settings.ENABLEPROXY Then
+                                                       If My.Settings.PHOST = "" Or My.Settings.PPORT = "" Then
                                                            wC.Proxy = Nothing
+                                                       Else
+                                                           wC.Proxy = New WebProxy(My.Settings.PHOST & ":" & My.Settings.PPORT)
                                                        End If
+                                                   ElseIf My.Settings.DISABLEPROXY Then
+                                                       wC.Proxy = Nothing
+                                                   End If
+                                                   Using wC.OpenRead("http://www.google.com")
                                                        Dim Data As New NameValueCollection
                                                        Data.Add("username", Convert.ToString(user))
                                                        Data.Add("password", Convert.ToString(getSHA1Hash(pass)))

@@ -30,7 +30,7 @@ Public Class Notification
             ElseIf My.Settings.MIDDLETOP Then
                 ' Horizontal centre: for Left 0, Width 1920 and a 350-wide form, 0 + 960 - 175 =
                 ' 785.
-                Me.Location = New Point(screenarea.Left \ 2 + screenarea.Width \ 2 - Width \ 2, 0)
+                Me.Location = New Point(screenarea.Left + screenarea.Width \ 2 - Width \ 2, 0)
             ElseIf My.Settings.RIGHTTOP Then
                 Me.Location = New Point(screenarea.Left + screenarea.Width - Width, 0)
 
@@ -38,11 +38,11 @@ Public Class Notification
             ElseIf My.Settings.LEFTMIDDLE Then
                 ' Vertical centre uses floating division, then CInt: for Top 0, Height 1040 and a
                 ' 224-high form, 0 + 520 - 112 = 408.
-                Me.Location = New Point(0, CInt(screenarea.Top / 2 + screenarea.Height / 2 - Height / 2))
+                Me.Location = New Point(0, CInt(screenarea.Top + screenarea.Height / 2 - Height / 2))
             ElseIf My.Settings.MIDDLECENTER Then
-                Me.Location = New Point(screenarea.Left \ 2 + screenarea.Width \ 2 - Width \ 2, CInt(screenarea.Top / 2 + screenarea.Height / 2 - Height / 2))
+                Me.Location = New Point(screenarea.Left + screenarea.Width \ 2 - Width \ 2, CInt(screenarea.Top + screenarea.Height / 2 - Height / 2))
             ElseIf My.Settings.RIGHTMIDDLE Then
-                Me.Location = New Point(screenarea.Left + screenarea.Width - Width, CInt(screenarea.Top / 2 + screenarea.Height / 2 - Height / 2))
+                Me.Location = New Point(screenarea.Left + screenarea.Width - Width, CInt(screenarea.Top + screenarea.Height / 2 - Height / 2))
 
 
             ElseIf My.Settings.LEFTBOTTOM Then
@@ -50,12 +50,11 @@ Public Class Notification
                 ' 1040 - 224 = 816.
                 Me.Location = New Point(0, screenarea.Top + screenarea.Height - Height)
             ElseIf My.Settings.MIDDLEBOTTOM Then
-                Me.Location = New Point(screenarea.Left \ 2 + screenarea.Width \ 2 - Width \ 2, screenarea.Top + screenarea.Height - Height)
+                Me.Location = New Point(screenarea.Left + screenarea.Width \ 2 - Width \ 2, screenarea.Top + screenarea.Height - Height)
             ElseIf My.Settings.RIGHTBOTTOM Then
                 Me.Location = New Point(screenarea.Left + screenarea.Width - Width, screenarea.Top + screenarea.Height - Height)
             End If
         Next
-        AddHandler Timer1.Tick, AddressOf timer1_Tick
     End Sub
     Private Sub FlatButton2_Click(sender As Object, e As EventArgs) Handles FlatButton2.Click
         Me.Close()
@@ -148,14 +147,14 @@ Public Class Notification
         tip1.Show("Previous / next", FlatButton2, New Point(FlatButton2.Bounds.Top - 71, -27))
     End Sub
     Private Sub FlatButton1_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton1.MouseLeave
-        tip1.Hide(FlatButton1)
+        tip1.Hide(FlatButton2)
     End Sub
 
     Private Sub FlatButton3_MouseHover(sender As Object, e As EventArgs) Handles FlatButton3.MouseHover
         tip2.Show("Visible status", FlatButton2, New Point(FlatButton2.Bounds.Top - 71, -27))
     End Sub
     Private Sub FlatButton3_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton3.MouseLeave
-        tip2.Hide(FlatButton3)
+        tip2.Hide(FlatButton2)
     End Sub
 
     Private Sub FlatButton2_MouseHover(sender As Object, e As EventArgs) Handles FlatButton2.MouseHover

@@ -406,6 +406,7 @@ Public Class Settings
         Dim rkApp As RegistryKey = _
         Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
         rkApp.SetValue(name, path)
+        rkApp.Close()
     End Sub
     ' Delete the specified value from the Current User Run key.
     Private Sub RemoveCurrentKey(ByVal name As String)
@@ -413,6 +414,7 @@ Public Class Settings
         Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
         ' Passing False makes deleting an absent value a no-op instead of an exception.
         rkApp.DeleteValue(name, False)
+        rkApp.Close()
     End Sub
 
     Private Sub RadioButton90_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.Click
@@ -453,6 +455,7 @@ Public Class Settings
             Dim response As System.Net.HttpWebResponse = request.GetResponse()
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             Dim newestversion As String = sr.ReadToEnd()
+            response.Close()
             Dim currentversion As String = Application.ProductVersion
             If newestversion.Contains(currentversion) = False Then
                 LinkLabel1.LinkBehavior = LinkBehavior.NeverUnderline
@@ -529,7 +532,7 @@ Public Class Settings
     End Sub
 
     Private Sub FlatBduttonf78d_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton1.MouseLeave
-        tip2.Hide(FlatButton1)
+        tip2.Hide(FlatButton2)
     End Sub
 
     Private Sub FlatButton7d3f86_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton5.MouseHover
@@ -537,7 +540,7 @@ Public Class Settings
     End Sub
 
     Private Sub FlatBduttonf738d_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton5.MouseLeave
-        tip3.Hide(FlatButton1)
+        tip3.Hide(FlatButton2)
     End Sub
 
     Private Sub FlatButton5_Click(sender As Object, e As EventArgs) Handles FlatButton5.Click

@@ -53,6 +53,7 @@ Public Class Sliderplus
 
 
         e.Graphics.FillRectangle(percenfillBrush, 0, 0, x, Me.ClientSize.Height)
+        percenfillBrush.Dispose()
 
     End Sub
 

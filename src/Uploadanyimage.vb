@@ -168,21 +168,21 @@ Public Class Uploadanyimage
     End Sub
 
     Private Sub FlatBduttonfh78_Click(sender As Object, e As EventArgs) Handles FlatButton1.MouseLeave
-        tip2.Hide(FlatButton1)
+        tip2.Hide(FlatButton2)
     End Sub
     Private Sub FlatButton7f33h86_Click(sender As Object, e As EventArgs) Handles FlatButton3.MouseHover
         tip3.Show("Upload", FlatButton2, New System.Drawing.Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
     Private Sub FlatBdutto3nfh78_Click(sender As Object, e As EventArgs) Handles FlatButton3.MouseLeave
-        tip3.Hide(FlatButton3)
+        tip3.Hide(FlatButton2)
     End Sub
     Private Sub FlatButton7f33Dh86_Click(sender As Object, e As EventArgs) Handles FlatButton4.MouseHover
         tip4.Show("Google +", FlatButton2, New System.Drawing.Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
     Private Sub FlatBdutto3nfhD78_Click(sender As Object, e As EventArgs) Handles FlatButton4.MouseLeave
-        tip4.Hide(FlatButton4)
+        tip4.Hide(FlatButton2)
     End Sub
 
     Private Async Sub FlatButton3_Click(sender As Object, e As EventArgs) Handles FlatButton3.Click
@@ -196,8 +196,6 @@ Public Class Uploadanyimage
             Await FadeOut(Uploading, 100)
             If value Is Nothing OrElse value = "There was something wrong" Then
                 Errormsg.ShowDialog()
-            Else
-                Await FadeOut(Uploading, 100)
             End If
 
         Catch ex As Exception
@@ -214,19 +212,19 @@ Public Class Uploadanyimage
                                                     Try
 
                                                         Dim cp As New WebClient
-                                                        Using cp.OpenRead("http://www.google.com")
-                                                            ' With neither proxy setting on, WebClient keeps
-                                                            ' its default proxy. ENABLEPROXY with an empty host
-                                                            ' or port also means no proxy.
-                                                            If My.Settings.ENABLEPROXY Then
-                                                                If My.Settings.PHOST = "" Or My.Settings.PPORT = "" Then
-                                                                    cp.Proxy = Nothing
-                                                                Else
-                                                                    cp.Proxy = New WebProxy(My.Settings.PHOST + ":" + My.Settings.PPORT)
-                                                                End If
-                                                            ElseIf My.Settings.DISABLEPROXY Then
+                                                        ' With neither proxy setting on, WebClient keeps
+                                                        ' its default proxy. ENABLEPROXY with an empty host
+                                                        ' or port also means no proxy.
+                                                        If My.Settings.ENABLEPROXY Then
+                                                            If My.Settings.PHOST = "" Or My.Settings.PPORT = "" Then
                                                                 cp.Proxy = Nothing
+                                                            Else
+                                                                cp.Proxy = New WebProxy(My.Settings.PHOST + ":" + My.Settings.PPORT)
                                                             End If
+                                                        ElseIf My.Settings.DISABLEPROXY Then
+                                                            cp.Proxy = Nothing
+                                                        End If
+                                                        Using cp.OpenRead("http://www.google.com")
 
                                                             Dim values As New Specialized.NameValueCollection
                                                             ' The whole file is held in memory and Base64 grows
@@ -257,6 +255,8 @@ Public Class Uploadanyimage
                                                             Return responsefromserver
                                                         End Using
                                                     Catch ex As Exception
+                                                        ' A failed upload leaves no older link behind as if it were this one's.
+                                                        If Properties.Google = False Then My.Settings.IMAGELURL = String.Empty
                                                         Return Nothing
                                                     End Try
                                                 End Function)
@@ -274,14 +274,14 @@ Public Class Uploadanyimage
             End While
             o.Opacity = 0
             Uploading.Close()
-            If My.Settings.COPYLINK Then
-                If My.Settings.IMAGELURL <> String.Empty Then
+            If My.Settings.COPYLINK AndAlso Properties.Google = False Then
+                If My.Settings.IMAGELURL <> String.Empty AndAlso My.Settings.IMAGELURL <> "There was something wrong" Then
                     ' copy=False means the link is not kept on the clipboard after the process
                     ' exits. A busy clipboard is retried 5 times, 200 ms apart.
                     Clipboard.SetDataObject(My.Settings.IMAGELURL, False, 5, 200)
                 Else
-                    ' This runs only when COPYLINK is on and there is no link, so an older
-                    ' clipboard entry is not left behind.
+                    ' This runs only when COPYLINK is on and there is no link or only the refusal,
+                    ' so an older clipboard entry is not left behind.
                     Clipboard.Clear()
                 End If
             End If
@@ -299,12 +299,10 @@ Public Class Uploadanyimage
             Await FadeOut(Uploading, 100)
             If value Is Nothing OrElse value = "There was something wrong" Then
                 Errormsg.ShowDialog()
-            Else
-                Await FadeOut(Uploading, 100)
             End If
             ' This skips the search when the upload failed or returned the error text. The link is
             ' escaped so it survives as a single query parameter.
-            If My.Settings.IMGURURL <> String.Empty AndAlso My.Settings.IMGURURL <> "There was something wrong" Then
+            If value IsNot Nothing AndAlso My.Settings.IMGURURL <> String.Empty AndAlso My.Settings.IMGURURL <> "There was something wrong" Then
                 Process.Start("https://www.google.gr/searchbyimage?biw=2133&bih=1061&site=search&image_url=" & Uri.EscapeDataString(My.Settings.IMGURURL) & "&sa=X&ved=0ahUKEwjao6XQofrKAhUCXSwKHRGjBdoQ9Q8IGigA")
             End If
 

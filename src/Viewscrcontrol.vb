@@ -150,6 +150,7 @@ Public Class Viewscrcontrol
                     End If
 
                     imagebmp.Dispose()
+                    imageclone.Dispose()
                     streamimage.Dispose()
                     buffer = Nothing
                     sfd.Dispose()
@@ -174,6 +175,7 @@ Public Class Viewscrcontrol
             If My.Settings.IMAGELURL <> String.Empty AndAlso My.Settings.IMAGELURL <> "There was something wrong" Then
                 Notification.FlatButton3.Tag = "pin"
                 Notification.FlatButton3.BackgroundImage = My.Resources.pin
+                RemoveHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
                 AddHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
 
                 If IO.File.Exists(My.Settings.IMAGE) Then
@@ -216,6 +218,7 @@ Public Class Viewscrcontrol
                         End If
 
                     End If
+                    imageclone.Dispose()
 
                 End If
             End If
@@ -255,9 +258,10 @@ Public Class Viewscrcontrol
             ' Half the leftover space on each side centres the image. The offset is negative if it
             ' still does not fit at 2%.
             Dim p As New PointF((e.PageBounds.Width - scaled__1.Width) / 2, (e.PageBounds.Height - scaled__1.Height) / 2)
-            e.Graphics.DrawImage(imageclone, p)
+            e.Graphics.DrawImage(imageclone, New RectangleF(p, scaled__1))
 
             imagebmp.Dispose()
+            imageclone.Dispose()
             streamimage.Dispose()
             buffer = Nothing
 

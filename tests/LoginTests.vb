@@ -44,6 +44,19 @@ Public Class LoginTests
         End Sub)
     End Sub
 
+    ''' <summary>
+    ''' "Do not enable proxy", the default, passes by the system's proxy, here one that is down, for
+    ''' the connectivity probe too.
+    ''' </summary>
+    <Fact>
+    Sub LoginWithNoProxyChosenPassesByTheSystemProxy()
+        OnUi(Sub()
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1:9")
+            Click(Filled("demo", "demo"), "FlatButton4_Click")
+            Pump(Function() Saved.LOGGED)
+        End Sub)
+    End Sub
+
     <Fact>
     Sub PinnedLoginStaysSolidWhileThePointerIsOutside()
         OnUi(Sub()

@@ -73,13 +73,14 @@ Public Class NotificationTests
 
     ''' <summary>
     ''' Answers the print dialog with OK and the preview with its print button, then closes it, as a
-    ''' user does; the printer's stand-in writes the page as a PDF in the job owner's PDF folder.
+    ''' user does; the printer's stand-in writes the page as a PDF in the job owner's PDF folder. The
+    ''' image is larger than the page.
     ''' </summary>
     <Fact>
-    Sub PrintRowPrintsTheImageCentredOnItsPage()
+    Sub PrintRowPrintsTheImageFittedAndCentredOnItsPage()
         OnUi(Sub()
             Prepare()
-            Using image As New Bitmap(300, 300)
+            Using image As New Bitmap(2000, 2000)
                 Graphics.FromImage(image).Clear(Color.Red)
                 image.Save(Saved.IMAGE)
             End Using
@@ -115,8 +116,9 @@ Public Class NotificationTests
                  End Function)
             Using page As New Bitmap(Directory.GetFiles(pages).Single())
                 Dim centre As Color = page.GetPixel(page.Width \ 2, page.Height \ 2)
-                Dim margin As Color = page.GetPixel(page.Width \ 4, page.Height \ 4)
-                Assert.True(centre.R > 200 AndAlso centre.G < 50 AndAlso margin.G > 200, "the red image is not centred on a white page")
+                Dim top As Color = page.GetPixel(page.Width \ 2, page.Height \ 10)
+                Dim bottom As Color = page.GetPixel(page.Width \ 2, page.Height * 9 \ 10)
+                Assert.True(centre.R > 200 AndAlso centre.G < 50 AndAlso top.G > 200 AndAlso bottom.G > 200, "the red image is not fitted and centred on a white page")
             End Using
         End Sub)
     End Sub

@@ -19,9 +19,11 @@ Module Ui
     Public ReadOnly Saved As Quarenia.My.MySettings = Quarenia.My.MySettings.Default
     Public ReadOnly Store As String = Path.Combine(Environment.GetEnvironmentVariable("QUARENIA_STUBS"), "out", "store")
     Public ReadOnly BrowserLog As String = Environment.GetEnvironmentVariable("QUARENIA_BROWSER_LOG")
+    Private ReadOnly SystemProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
 
     ''' <summary>
-    ''' Closes every form, resets the settings to their defaults and lets awaits resume on this thread.
+    ''' Closes every form, resets the settings and the system's proxy to their defaults and lets awaits
+    ''' resume on this thread.
     ''' </summary>
     Public Sub Fresh()
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
@@ -30,6 +32,7 @@ Module Ui
         Next
         Forms.Main = Nothing
         If Watch IsNot Nothing Then Watch.Dispose()
+        Net.WebRequest.DefaultWebProxy = SystemProxy
         Saved.Reset()
         Cursor.Position = Point.Empty
     End Sub
@@ -105,6 +108,7 @@ Module Ui
     ''' </summary>
     Public Function WatchErrormsg() As Func(Of Boolean)
         Dim shown As Boolean = False
+        If Watch IsNot Nothing Then Watch.Dispose()
         Watch = New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
         AddHandler Watch.Tick, Sub()
                                    For Each dialog In Application.OpenForms.OfType(Of Quarenia.Errormsg)().ToList()

@@ -7,6 +7,8 @@ Public Class UploadTests
         Return upload
     End Function
 
+    Private Const Older As String = "https://imagehost.example/older"
+
     Private Function Made(name As String, format As Imaging.ImageFormat) As String
         Dim file As String = Path.Combine(Path.GetTempPath(), name)
         Using image As New Bitmap(64, 48)
@@ -36,12 +38,15 @@ Public Class UploadTests
     Sub GoogleUploadsWithTheDirectLinkAndOpensTheSearch()
         OnUi(Sub()
             LogIn()
+            Saved.COPYLINK = True
+            Saved.IMAGELURL = Older
             Dim image As String = Made("upload.jpg", Imaging.ImageFormat.Jpeg)
             Click(Dropped(image), "FlatButton4_Click")
             Pump(Function() Browsed().Any(Function(url) url.Contains("searchbyimage")))
             Assert.Matches("^https://imagehost\.example/images/\w+\.jpg$", Saved.IMGURURL)
             Assert.Equal(File.ReadAllBytes(image), File.ReadAllBytes(Stored(Saved.IMGURURL)))
             Assert.Contains(Uri.EscapeDataString(Saved.IMGURURL), Browsed().Last())
+            Assert.NotEqual(Older, Clipboard.GetText())
         End Sub)
     End Sub
 
@@ -58,13 +63,44 @@ Public Class UploadTests
     End Sub
 
     ''' <summary>
+    ''' With the user's own proxy down, neither upload copies the older link, and the search opens
+    ''' nothing.
+    ''' </summary>
+    <Fact>
+    Sub UploadsThatFailCopyNoOlderLinkAndOpenNoSearch()
+        OnUi(Sub()
+            LogIn()
+            Saved.COPYLINK = True
+            Saved.IMAGELURL = Older
+            Saved.DISABLEPROXY = False
+            Saved.ENABLEPROXY = True
+            Saved.PHOST = "127.0.0.1"
+            Saved.PPORT = "9"
+            Dim image As String = Made("down.png", Imaging.ImageFormat.Png)
+            Dim failed As Func(Of Boolean) = WatchErrormsg()
+            Click(Dropped(image), "FlatButton3_Click")
+            Pump(failed)
+            Assert.NotEqual(Older, Clipboard.GetText())
+            failed = WatchErrormsg()
+            Dim before As Integer = Browsed().Length
+            Click(Dropped(image), "FlatButton4_Click")
+            Pump(failed)
+            Dim opened As Date = Date.Now.AddSeconds(2)
+            Pump(Function() Date.Now > opened)
+            Assert.Empty(Browsed().Skip(before))
+        End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Each upload runs on a worker thread, as the program runs it, so a choice read from a Settings
-    ''' form kept per thread would stay as it was on one of them.
+    ''' form kept per thread would stay as it was on one of them. Until then "Do not enable proxy"
+    ''' passes by the system's proxy, here one that is down, for the connectivity probe too.
     ''' </summary>
     <Fact>
     Sub UploadsAfterApplyingYourOwnProxyGoThroughIt()
         OnUi(Sub()
             LogIn()
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1:9")
             Dim image As String = Made("proxy.png", Imaging.ImageFormat.Png)
             Dim uploaded As Func(Of String) = Function()
                                                   Dim upload As Task(Of String) = Quarenia.Uploadanyimage.UploadImage(image)
