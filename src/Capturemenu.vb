@@ -102,7 +102,7 @@ Public Class Capturemenu
     End Sub
 
 #Region "Preveware"
-    Private Sub UserConstrol1_Load(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Capturemenu_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Dim indexx As ListViewItem
 
         ' Activating the menu clears any selected paint tool and turns brus off.
@@ -122,7 +122,7 @@ Public Class Capturemenu
     ''' KeyPreview lets KeyDown see Alt+F4 first. The close it raises is cancelled once, then the
     ''' flag resets.
     ''' </summary>
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Capturemenu_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If _altF4Pressed Then
             If e.CloseReason = CloseReason.UserClosing Then
                 e.Cancel = True
@@ -133,7 +133,7 @@ Public Class Capturemenu
 
 #End Region
 
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub Capturemenu_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.Alt = True AndAlso e.KeyCode = Keys.F4 Then
 
             _altF4Pressed = True
@@ -146,18 +146,18 @@ Public Class Capturemenu
         End If
     End Sub
 
-    Private Sub Form4_Desssct2ivate(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Capturemenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SendMessage(ListViewcapture1.Handle, LVM_SETHOTCURSOR, IntPtr.Zero, Windows.Forms.Cursors.Arrow.Handle)
         Capturefull()
         Exitcapture()
     End Sub
-    Private Sub Form4_Desssct2ivsate(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub Capturemenu_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         MakeTopMost(Me)
 
     End Sub
 
-    Private Sub ListViewtaskbar1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewcapture1.Click
+    Private Sub ListViewcapture1_Click(sender As Object, e As EventArgs) Handles ListViewcapture1.Click
         ' The menu is visible when clicked, so this hides it before acting.
         Me.Visible = Not Me.Visible
         If ListViewcapture1.Items(0).Selected Then
@@ -187,7 +187,7 @@ Public Class Capturemenu
 
     End Sub
 
-    Private Sub ScreenContainer_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
+    Private Sub Capturemenu_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.Escape Then
             Me.Hide()
         End If

@@ -2,7 +2,7 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text
 
 Public Class Drop
-    Private Sub UserControl4_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
+    Private Sub Drop_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
 
         Dim G As Graphics = e.Graphics
         G.SmoothingMode = SmoothingMode.HighQuality
@@ -28,7 +28,7 @@ Public Class Drop
 
     End Sub
 
-    Private Sub Imageviewimage_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Drop_Load(sender As Object, e As EventArgs) Handles Me.Load
         SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         SetStyle(ControlStyles.AllPaintingInWmPaint, True)
         SetStyle(ControlStyles.UserPaint, True)

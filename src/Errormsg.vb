@@ -43,7 +43,7 @@ Public Class Errormsg
         Application.Exit()
     End Sub
 
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub Errormsg_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         drag = True
         ' Stores the cursor's offset from the form's corner so the grab point stays under the
         ' cursor while dragging.
@@ -51,7 +51,7 @@ Public Class Errormsg
         mousey = Windows.Forms.Cursor.Position.Y - Me.Top
     End Sub
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, _
+    Private Sub Errormsg_MouseMove(ByVal sender As Object, _
      ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If drag Then
             Me.Top = Windows.Forms.Cursor.Position.Y - mousey
@@ -59,7 +59,7 @@ Public Class Errormsg
         End If
     End Sub
 
-    Private Sub Form1_MouseUp(ByVal sender As Object, _
+    Private Sub Errormsg_MouseUp(ByVal sender As Object, _
      ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         drag = False
     End Sub
@@ -72,11 +72,11 @@ Public Class Errormsg
         End Get
     End Property
 
-    Private Sub FlatButton7f86_Click(sender As Object, e As EventArgs) Handles FlatButton2.MouseHover
+    Private Sub FlatButton2_MouseHover(sender As Object, e As EventArgs) Handles FlatButton2.MouseHover
         tip1.Show("Close", FlatButton2, New Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBduttonf78_Click(sender As Object, e As EventArgs) Handles FlatButton2.MouseLeave
+    Private Sub FlatButton2_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton2.MouseLeave
         tip1.Hide(FlatButton2)
     End Sub
 End Class

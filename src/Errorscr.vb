@@ -1,7 +1,7 @@
 Imports System.Drawing.Drawing2D
 Public Class Errorscr
     Dim blackPen As New SolidBrush(Color.FromArgb(213, 0, 80))
-    Private Sub UserControl4_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
+    Private Sub Errorscr_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Dim g As Graphics = e.Graphics
         g.SmoothingMode = SmoothingMode.HighQuality
         g.PixelOffsetMode = PixelOffsetMode.HighQuality
@@ -26,7 +26,7 @@ Public Class Errorscr
         ft1.Dispose()
     End Sub
 
-    Private Sub Imageviewimage_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Errorscr_Load(sender As Object, e As EventArgs) Handles Me.Load
         SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint Or ControlStyles.DoubleBuffer Or ControlStyles.SupportsTransparentBackColor, True)
     End Sub
 End Class

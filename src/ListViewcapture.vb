@@ -99,7 +99,7 @@ Public Class ListViewcapture
 
     End Sub
 
-    Private Sub ListView1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub Me_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         Dim hittest As ListViewItem = Me.GetItemAt(e.X, e.Y)
         If Not IsNothing(hittest) Then
             Cursor = Cursors.Arrow

@@ -116,7 +116,7 @@ Public Class ListViewpainttools
 
     End Sub
 
-    Private Sub ListView1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub Me_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         ' The cursor stays Arrow whether or not the pointer is over a row.
         Dim hittest As ListViewItem = Me.GetItemAt(e.X, e.Y)
         If Not IsNothing(hittest) Then

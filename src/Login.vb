@@ -51,7 +51,7 @@ Public Class Login
         End Try
     End Sub
 
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Login_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Enter Then
             FlatButton4_Click(sender, e)
         End If
@@ -81,20 +81,20 @@ Public Class Login
         Process.Start("http://www.sync-portal.example/register")
     End Sub
 
-    Private Sub Form1_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
+    Private Sub Login_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
         drag = True
         mousex = Windows.Forms.Cursor.Position.X - Me.Left
         mousey = Windows.Forms.Cursor.Position.Y - Me.Top
     End Sub
 
-    Private Sub Form1_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+    Private Sub Login_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         If drag Then
             Me.Top = Windows.Forms.Cursor.Position.Y - mousey
             Me.Left = Windows.Forms.Cursor.Position.X - mousex
         End If
     End Sub
 
-    Private Sub Form1_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
+    Private Sub Login_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
         drag = False
     End Sub
 
@@ -113,19 +113,19 @@ Public Class Login
         LinkLabel2.LinkBehavior = LinkBehavior.NeverUnderline
     End Sub
 
-    Private Sub FlatButton7f86_Click(sender As Object, e As EventArgs) Handles FlatButton2.MouseHover
+    Private Sub FlatButton2_MouseHover(sender As Object, e As EventArgs) Handles FlatButton2.MouseHover
         tip1.Show("Close", FlatButton2, New Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBduttonf78_Click(sender As Object, e As EventArgs) Handles FlatButton2.MouseLeave
+    Private Sub FlatButton2_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton2.MouseLeave
         tip1.Hide(FlatButton2)
     End Sub
 
-    Private Sub FlatButton7fh86_Click(sender As Object, e As EventArgs) Handles FlatButton1.MouseHover
+    Private Sub FlatButton1_MouseHover(sender As Object, e As EventArgs) Handles FlatButton1.MouseHover
         tip2.Show("Visible status", FlatButton1, New Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBduttonfh78_Click(sender As Object, e As EventArgs) Handles FlatButton1.MouseLeave
+    Private Sub FlatButton1_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton1.MouseLeave
         tip2.Hide(FlatButton1)
     End Sub
 

@@ -9,7 +9,7 @@ Public Class Notification
     Private tip2 As New Customtip
     Private tip3 As New Customtip
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Notification_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         UserControl41.Visible = True
         UserControl21.Visible = False
         UserControl11.Visible = True

@@ -101,7 +101,7 @@ Public Class Settings
         End If
 
     End Sub
-    Private Sub JbButton1_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton1.Paint
+    Private Sub JbButton1_Paint(sender As Object, e As PaintEventArgs) Handles JbButton1.Paint
         If JbButton1.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -109,7 +109,7 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub JbButton8_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton8.Paint
+    Private Sub JbButton8_Paint(sender As Object, e As PaintEventArgs) Handles JbButton8.Paint
         If JbButton8.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -117,7 +117,7 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub JbButton5_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton5.Paint
+    Private Sub JbButton5_Paint(sender As Object, e As PaintEventArgs) Handles JbButton5.Paint
         If JbButton5.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -125,7 +125,7 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub JbButton7_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton7.Paint
+    Private Sub JbButton7_Paint(sender As Object, e As PaintEventArgs) Handles JbButton7.Paint
         If JbButton7.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -133,7 +133,7 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub JbButton3_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton3.Paint
+    Private Sub JbButton3_Paint(sender As Object, e As PaintEventArgs) Handles JbButton3.Paint
         If JbButton3.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -141,7 +141,7 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub JbButton6_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton6.Paint
+    Private Sub JbButton6_Paint(sender As Object, e As PaintEventArgs) Handles JbButton6.Paint
         If JbButton6.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -149,7 +149,7 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub JbButton2_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton2.Paint
+    Private Sub JbButton2_Paint(sender As Object, e As PaintEventArgs) Handles JbButton2.Paint
         If JbButton2.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -157,7 +157,7 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub JbButton9_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton9.Paint
+    Private Sub JbButton9_Paint(sender As Object, e As PaintEventArgs) Handles JbButton9.Paint
         If JbButton9.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -165,7 +165,7 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub JbButton4_CheckedChanged(sender As Object, e As PaintEventArgs) Handles JbButton4.Paint
+    Private Sub JbButton4_Paint(sender As Object, e As PaintEventArgs) Handles JbButton4.Paint
         If JbButton4.Checked Then
             e.Graphics.DrawImage(My.Resources.LOCATIONUNCHECKED, x, y, imglocwidth, imglocheight)
         Else
@@ -268,19 +268,19 @@ Public Class Settings
     ''' Radio buttons are exclusive only within their own container. Format, proxy and overlay
     ''' colour each sit on a separate tab page, so each page forms its own group.
     ''' </summary>
-    Private Sub RadioButton_Click(sender As Object, e As EventArgs) Handles RadioButton2.Click, RadioButton1.Click
+    Private Sub FormatRadioButton_Click(sender As Object, e As EventArgs) Handles RadioButton2.Click, RadioButton1.Click
         If sender.Checked = False Then
             sender.Checked = True
         End If
     End Sub
 
-    Private Sub RadioButton2_Click(sender As Object, e As EventArgs) Handles RadioButton4.Click, RadioButton3.Click
+    Private Sub ProxyRadioButton_Click(sender As Object, e As EventArgs) Handles RadioButton4.Click, RadioButton3.Click
         If sender.Checked = False Then
             sender.Checked = True
         End If
     End Sub
 
-    Private Sub RadioButton5_Click(sender As Object, e As EventArgs) Handles RadioButton7.Click, RadioButton6.Click, RadioButton5.Click
+    Private Sub OverlayRadioButton_Click(sender As Object, e As EventArgs) Handles RadioButton7.Click, RadioButton6.Click, RadioButton5.Click
         If sender.Checked = False Then
             sender.Checked = True
         End If
@@ -288,7 +288,7 @@ Public Class Settings
 
     ''' <summary>
     ''' Only ever unchecks. Each flag matches one position button, and any button whose state
-    ''' differs from its flag is cleared. The clicked button is re-checked by CheckBSox2_Click, so
+    ''' differs from its flag is cleared. The clicked button is re-checked by JbButton_Click, so
     ''' exactly one of the nine bound position settings ends up True.
     ''' </summary>
     Private Sub EnableCheckBox(C1 As Boolean, C2 As Boolean, C3 As Boolean, C4 As Boolean, C5 As Boolean, C6 As Boolean, C7 As Boolean, C8 As Boolean, C9 As Boolean)
@@ -323,31 +323,31 @@ Public Class Settings
         End If
     End Sub
 
-    Private Sub CheckBx1_Click(sender As Object, e As EventArgs) Handles JbButton1.Click
+    Private Sub JbButton1_Click(sender As Object, e As EventArgs) Handles JbButton1.Click
         EnableCheckBox(True, False, False, False, False, False, False, False, False)
     End Sub
-    Private Sub CheckBo2_Click(sender As Object, e As EventArgs) Handles JbButton8.Click
+    Private Sub JbButton8_Click(sender As Object, e As EventArgs) Handles JbButton8.Click
         EnableCheckBox(False, True, False, False, False, False, False, False, False)
     End Sub
-    Private Sub CheckBo3_Click(sender As Object, e As EventArgs) Handles JbButton5.Click
+    Private Sub JbButton5_Click(sender As Object, e As EventArgs) Handles JbButton5.Click
         EnableCheckBox(False, False, True, False, False, False, False, False, False)
     End Sub
-    Private Sub CheckBo7_Click(sender As Object, e As EventArgs) Handles JbButton7.Click
+    Private Sub JbButton7_Click(sender As Object, e As EventArgs) Handles JbButton7.Click
         EnableCheckBox(False, False, False, True, False, False, False, False, False)
     End Sub
-    Private Sub CheckBox2_Click(sender As Object, e As EventArgs) Handles JbButton3.Click
+    Private Sub JbButton3_Click(sender As Object, e As EventArgs) Handles JbButton3.Click
         EnableCheckBox(False, False, False, False, True, False, False, False, False)
     End Sub
-    Private Sub CheckBox9_Click(sender As Object, e As EventArgs) Handles JbButton6.Click
+    Private Sub JbButton6_Click(sender As Object, e As EventArgs) Handles JbButton6.Click
         EnableCheckBox(False, False, False, False, False, True, False, False, False)
     End Sub
-    Private Sub CheckBo4_Click(sender As Object, e As EventArgs) Handles JbButton2.Click
+    Private Sub JbButton2_Click(sender As Object, e As EventArgs) Handles JbButton2.Click
         EnableCheckBox(False, False, False, False, False, False, True, False, False)
     End Sub
-    Private Sub CheckBox3_Click(sender As Object, e As EventArgs) Handles JbButton9.Click
+    Private Sub JbButton9_Click(sender As Object, e As EventArgs) Handles JbButton9.Click
         EnableCheckBox(False, False, False, False, False, False, False, True, False)
     End Sub
-    Private Sub CheckBox6_Click(sender As Object, e As EventArgs) Handles JbButton4.Click
+    Private Sub JbButton4_Click(sender As Object, e As EventArgs) Handles JbButton4.Click
         EnableCheckBox(False, False, False, False, False, False, False, False, True)
     End Sub
 
@@ -355,13 +355,13 @@ Public Class Settings
     ''' A button-style CheckBox toggles itself on click, so clicking the active position would clear
     ''' it. This forces the clicked one back on, so one position is always selected.
     ''' </summary>
-    Private Sub CheckBSox2_Click(sender As Object, e As EventArgs) Handles JbButton1.Click, JbButton8.Click, JbButton5.Click, JbButton3.Click, JbButton7.Click, JbButton6.Click, JbButton4.Click, JbButton9.Click, JbButton2.Click
+    Private Sub JbButton_Click(sender As Object, e As EventArgs) Handles JbButton1.Click, JbButton8.Click, JbButton5.Click, JbButton3.Click, JbButton7.Click, JbButton6.Click, JbButton4.Click, JbButton9.Click, JbButton2.Click
         If sender.Checked = False Then
             sender.Checked = True
         End If
     End Sub
 
-    Private Sub Form1_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
+    Private Sub Settings_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
         drag = True
         ' Keeps the cursor's offset from the window corner. Example: Left 100 and cursor X 130
         ' give mousex 30; dragging the cursor to 200 moves Left to 170. The drag only starts on
@@ -370,18 +370,18 @@ Public Class Settings
         mousey = Windows.Forms.Cursor.Position.Y - Me.Top
     End Sub
 
-    Private Sub Form1_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+    Private Sub Settings_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         If drag Then
             Me.Top = Windows.Forms.Cursor.Position.Y - mousey
             Me.Left = Windows.Forms.Cursor.Position.X - mousex
         End If
     End Sub
 
-    Private Sub Form1_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
+    Private Sub Settings_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
         drag = False
     End Sub
 
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Settings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Proxy host and port are editable only while a custom proxy is chosen.
         ' RadioButton4_CheckedChanged keeps this in step after load.
         If RadioButton3.Checked = True Then
@@ -417,7 +417,7 @@ Public Class Settings
         rkApp.Close()
     End Sub
 
-    Private Sub RadioButton90_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.Click
+    Private Sub CheckBox1_Click(sender As Object, e As EventArgs) Handles CheckBox1.Click
         If My.Settings.STARTUP = True Then
             ' The value name must match the one in RemoveCurrentKey, or turning startup off leaves
             ' the entry behind. The stored path is the entry assembly's location at the time of
@@ -518,28 +518,28 @@ Public Class Settings
             Errormsg.ShowDialog()
         End Try
     End Sub
-    Private Sub FlatButton7f86_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton2.MouseHover
+    Private Sub FlatButton2_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton2.MouseHover
         ' The tip is placed relative to FlatButton2. With its Top at 5, the offset is (-66, -28).
         tip1.Show("Close", FlatButton2, New Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBduttonf78_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton2.MouseLeave
+    Private Sub FlatButton2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton2.MouseLeave
         tip1.Hide(FlatButton2)
     End Sub
 
-    Private Sub FlatButton7df86_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton1.MouseHover
+    Private Sub FlatButton1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton1.MouseHover
         tip2.Show("Visible status", FlatButton2, New Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBduttonf78d_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton1.MouseLeave
+    Private Sub FlatButton1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton1.MouseLeave
         tip2.Hide(FlatButton2)
     End Sub
 
-    Private Sub FlatButton7d3f86_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton5.MouseHover
+    Private Sub FlatButton5_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton5.MouseHover
         tip3.Show("Log out", FlatButton2, New Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBduttonf738d_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton5.MouseLeave
+    Private Sub FlatButton5_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton5.MouseLeave
         tip3.Hide(FlatButton2)
     End Sub
 

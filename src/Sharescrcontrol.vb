@@ -11,7 +11,7 @@ Public Class Sharescrcontrol
     Public Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As UInt32, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
     End Function
 
-    Private Sub UserControl2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Sharescrcontrol_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' With one-click activation the list view shows a hand cursor over hot rows; setting the
         ' hot cursor to the arrow keeps the pointer unchanged.
         SendMessage(ListViewnotification2.Handle, LVM_SETHOTCURSOR, IntPtr.Zero, Cursors.Arrow.Handle)
@@ -57,7 +57,7 @@ Public Class Sharescrcontrol
     ''' Wired to Click, not to selection change. MultiSelect is off, so at most one branch runs;
     ''' Items(3) needs all four rows loaded.
     ''' </summary>
-    Private Sub ListViewnotification2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewnotification2.Click
+    Private Sub ListViewnotification2_Click(sender As Object, e As EventArgs) Handles ListViewnotification2.Click
         If ListViewnotification2.Items(0).Selected Then
             ' An empty setting, or one holding this message text, opens nothing and leaves the pin
             ' state alone.

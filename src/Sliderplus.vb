@@ -13,18 +13,18 @@ Public Class Sliderplus
     Public Const MaximumValue As Single = 250
     Public MouseIsDown As Boolean = False
 
-    Private Sub picSlider_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub Sliderplus_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         MouseIsDown = True
         ' A press jumps straight to the pointer, and dragging continues until MouseUp. SetValue
         ' clamps x values past either edge.
         SetValue(XtoValue(e.X))
     End Sub
 
-    Private Sub picSlider_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub Sliderplus_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If MouseIsDown Then SetValue(XtoValue(e.X))
     End Sub
 
-    Private Sub picSlider_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
+    Private Sub Sliderplus_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         MouseIsDown = False
     End Sub
 
@@ -46,7 +46,7 @@ Public Class Sliderplus
             / (MaximumValue - MinimumValue)
     End Function
 
-    Private Sub picSlider_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub Sliderplus_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim x As Single = ValueToX(SliderValue)
 
         Dim percenfillBrush As New SolidBrush(Color.FromArgb(213, 0, 80))

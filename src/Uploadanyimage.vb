@@ -9,7 +9,7 @@ Public Class Uploadanyimage
     Dim mousex As Integer
     Dim mousey As Integer
 
-    Private Sub Form1_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
+    Private Sub Uploadanyimage_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
 
         drag = True
         ' Stores the cursor's offset from the window corner in screen coordinates, so the window
@@ -17,13 +17,13 @@ Public Class Uploadanyimage
         mousex = Windows.Forms.Cursor.Position.X - Me.Left
         mousey = Windows.Forms.Cursor.Position.Y - Me.Top
     End Sub
-    Private Sub Form1_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+    Private Sub Uploadanyimage_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         If drag Then
             Me.Top = Windows.Forms.Cursor.Position.Y - mousey
             Me.Left = Windows.Forms.Cursor.Position.X - mousex
         End If
     End Sub
-    Private Sub Form1_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
+    Private Sub Uploadanyimage_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
         drag = False
     End Sub
     Dim tip1 As New Customtip
@@ -31,7 +31,7 @@ Public Class Uploadanyimage
     Dim tip3 As New Customtip
     Dim tip4 As New Customtip
 
-    Private Sub Cloud1_Load(sender As Object, e As EventArgs) Handles Cloud1.Click
+    Private Sub Cloud1_Click(sender As Object, e As EventArgs) Handles Cloud1.Click
         Try
             Using openFileDialog As New OpenFileDialog()
                 openFileDialog.Title = "Open Image"
@@ -65,11 +65,11 @@ Public Class Uploadanyimage
         Me.Close()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Uploadanyimage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.AllowDrop = True
     End Sub
 
-    Private Sub Form1_DragDrop(sender As Object, e As DragEventArgs) Handles Me.DragDrop
+    Private Sub Uploadanyimage_DragDrop(sender As Object, e As DragEventArgs) Handles Me.DragDrop
         Try
             ' Files are handled in drop order, so with several images the last one overwrites the
             ' labels and settings. Files with other extensions are skipped silently.
@@ -93,7 +93,7 @@ Public Class Uploadanyimage
 
     End Sub
 
-    Private Sub Form1_DragEnter(sender As Object, e As DragEventArgs) Handles Me.DragEnter
+    Private Sub Uploadanyimage_DragEnter(sender As Object, e As DragEventArgs) Handles Me.DragEnter
         ' For any other data the effect stays None, so DragDrop never fires.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
     End Sub
@@ -156,32 +156,32 @@ Public Class Uploadanyimage
         End Try
     End Sub
 
-    Private Sub FlatButton7f86_Click(sender As Object, e As EventArgs) Handles FlatButton2.MouseHover
+    Private Sub FlatButton2_MouseHover(sender As Object, e As EventArgs) Handles FlatButton2.MouseHover
         tip1.Show("Close", FlatButton2, New System.Drawing.Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBduttonf78_Click(sender As Object, e As EventArgs) Handles FlatButton2.MouseLeave
+    Private Sub FlatButton2_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton2.MouseLeave
         tip1.Hide(FlatButton2)
     End Sub
-    Private Sub FlatButton7fh86_Click(sender As Object, e As EventArgs) Handles FlatButton1.MouseHover
+    Private Sub FlatButton1_MouseHover(sender As Object, e As EventArgs) Handles FlatButton1.MouseHover
         tip2.Show("Visible status", FlatButton2, New System.Drawing.Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBduttonfh78_Click(sender As Object, e As EventArgs) Handles FlatButton1.MouseLeave
+    Private Sub FlatButton1_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton1.MouseLeave
         tip2.Hide(FlatButton2)
     End Sub
-    Private Sub FlatButton7f33h86_Click(sender As Object, e As EventArgs) Handles FlatButton3.MouseHover
+    Private Sub FlatButton3_MouseHover(sender As Object, e As EventArgs) Handles FlatButton3.MouseHover
         tip3.Show("Upload", FlatButton2, New System.Drawing.Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBdutto3nfh78_Click(sender As Object, e As EventArgs) Handles FlatButton3.MouseLeave
+    Private Sub FlatButton3_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton3.MouseLeave
         tip3.Hide(FlatButton2)
     End Sub
-    Private Sub FlatButton7f33Dh86_Click(sender As Object, e As EventArgs) Handles FlatButton4.MouseHover
+    Private Sub FlatButton4_MouseHover(sender As Object, e As EventArgs) Handles FlatButton4.MouseHover
         tip4.Show("Google +", FlatButton2, New System.Drawing.Point(FlatButton2.Bounds.Top - 71, -28))
     End Sub
 
-    Private Sub FlatBdutto3nfhD78_Click(sender As Object, e As EventArgs) Handles FlatButton4.MouseLeave
+    Private Sub FlatButton4_MouseLeave(sender As Object, e As EventArgs) Handles FlatButton4.MouseLeave
         tip4.Hide(FlatButton2)
     End Sub
 

@@ -18,7 +18,7 @@ Public Class Viewscrcontrol
 
 
 
-    Private Sub UserControl1_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Viewscrcontrol_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Reading Handle creates the list's window if it does not exist yet, so the message has a
         ' target.
         SendMessage(Me.ListViewnotification2.Handle, LVM_SETHOTCURSOR, IntPtr.Zero, Cursors.Arrow.Handle)
@@ -90,10 +90,10 @@ Public Class Viewscrcontrol
     End Sub
 
     ''' <summary>
-    ''' Despite the name, this runs on Click. If no item is selected, none of the branches runs. All
-    ''' four items must exist, or indexing throws.
+    ''' Runs on Click. If no item is selected, none of the branches runs. All four items must exist,
+    ''' or indexing throws.
     ''' </summary>
-    Private Sub ListViewnotification2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewnotification2.Click
+    Private Sub ListViewnotification2_Click(sender As Object, e As EventArgs) Handles ListViewnotification2.Click
         Dim imagestr As String = My.Settings.IMAGELURL
 
         If ListViewnotification2.Items(0).Selected Then

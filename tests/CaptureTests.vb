@@ -96,7 +96,7 @@ Public Class CaptureTests
             Forms.Captureregion.Show()
             Dim menu As Quarenia.Capturemenu = Forms.Capturemenu
             menu.ListViewcapture1.Items(0).Selected = True
-            Click(menu, "ListViewtaskbar1_SelectedIndexChanged")
+            Click(menu, "ListViewcapture1_Click")
             Using image As Bitmap = Uploaded()
                 Assert.Equal(Screen.PrimaryScreen.Bounds.Size, image.Size)
             End Using

@@ -12,7 +12,7 @@ Public Class NotificationTests
 
     Private Sub Choose(list As ListView, row As Integer, owner As Object)
         list.Items(row).Selected = True
-        Click(owner, "ListViewnotification2_SelectedIndexChanged")
+        Click(owner, "ListViewnotification2_Click")
     End Sub
 
     <Fact>

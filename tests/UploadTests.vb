@@ -3,7 +3,7 @@ Public Class UploadTests
         Dim upload As Quarenia.Uploadanyimage = Forms.Uploadanyimage
         upload.Show()
         Dim data As New DataObject(DataFormats.FileDrop, New String() {image})
-        Run(upload, "Form1_DragDrop", upload, New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Run(upload, "Uploadanyimage_DragDrop", upload, New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
         Return upload
     End Function
 
