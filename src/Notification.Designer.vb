@@ -28,10 +28,10 @@ Partial Class Notification
         Me.FlatButton1 = New Quarenia.FlatButton()
         Me.FlatButton3 = New Quarenia.FlatButton()
         Me.FlatButton2 = New Quarenia.FlatButton()
-        Me.UserControl11 = New Quarenia.Viewscrcontrol()
-        Me.UserControl41 = New Quarenia.Imageviewimage()
-        Me.UserControl61 = New Quarenia.locked()
-        Me.UserControl21 = New Quarenia.Sharescrcontrol()
+        Me.Viewscrcontrol1 = New Quarenia.Viewscrcontrol()
+        Me.Imageviewimage1 = New Quarenia.Imageviewimage()
+        Me.Locked1 = New Quarenia.locked()
+        Me.Sharescrcontrol1 = New Quarenia.Sharescrcontrol()
         Me.SuspendLayout()
         '
         'Timer1
@@ -100,42 +100,42 @@ Partial Class Notification
         Me.FlatButton2.TabStop = False
         Me.FlatButton2.TextColor = System.Drawing.Color.FromArgb(CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer))
         '
-        'UserControl11
+        'Viewscrcontrol1
         '
-        Me.UserControl11.BackColor = System.Drawing.Color.FromArgb(CType(CType(27, Byte), Integer), CType(CType(28, Byte), Integer), CType(CType(29, Byte), Integer))
-        Me.UserControl11.Location = New System.Drawing.Point(0, 40)
-        Me.UserControl11.Name = "UserControl11"
-        Me.UserControl11.Size = New System.Drawing.Size(185, 184)
-        Me.UserControl11.TabIndex = 11
-        Me.UserControl11.TabStop = False
-        Me.UserControl11.Visible = False
+        Me.Viewscrcontrol1.BackColor = System.Drawing.Color.FromArgb(CType(CType(27, Byte), Integer), CType(CType(28, Byte), Integer), CType(CType(29, Byte), Integer))
+        Me.Viewscrcontrol1.Location = New System.Drawing.Point(0, 40)
+        Me.Viewscrcontrol1.Name = "Viewscrcontrol1"
+        Me.Viewscrcontrol1.Size = New System.Drawing.Size(185, 184)
+        Me.Viewscrcontrol1.TabIndex = 11
+        Me.Viewscrcontrol1.TabStop = False
+        Me.Viewscrcontrol1.Visible = False
         '
-        'UserControl41
+        'Imageviewimage1
         '
-        Me.UserControl41.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(80, Byte), Integer))
-        Me.UserControl41.Location = New System.Drawing.Point(185, 0)
-        Me.UserControl41.Name = "UserControl41"
-        Me.UserControl41.Size = New System.Drawing.Size(165, 224)
-        Me.UserControl41.TabIndex = 15
-        Me.UserControl41.TabStop = False
+        Me.Imageviewimage1.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(80, Byte), Integer))
+        Me.Imageviewimage1.Location = New System.Drawing.Point(185, 0)
+        Me.Imageviewimage1.Name = "Imageviewimage1"
+        Me.Imageviewimage1.Size = New System.Drawing.Size(165, 224)
+        Me.Imageviewimage1.TabIndex = 15
+        Me.Imageviewimage1.TabStop = False
         '
-        'UserControl61
+        'Locked1
         '
-        Me.UserControl61.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(80, Byte), Integer))
-        Me.UserControl61.Location = New System.Drawing.Point(185, 0)
-        Me.UserControl61.Name = "UserControl61"
-        Me.UserControl61.Size = New System.Drawing.Size(165, 224)
-        Me.UserControl61.TabIndex = 16
-        Me.UserControl61.TabStop = False
+        Me.Locked1.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(80, Byte), Integer))
+        Me.Locked1.Location = New System.Drawing.Point(185, 0)
+        Me.Locked1.Name = "Locked1"
+        Me.Locked1.Size = New System.Drawing.Size(165, 224)
+        Me.Locked1.TabIndex = 16
+        Me.Locked1.TabStop = False
         '
-        'UserControl21
+        'Sharescrcontrol1
         '
-        Me.UserControl21.Location = New System.Drawing.Point(0, 40)
-        Me.UserControl21.Name = "UserControl21"
-        Me.UserControl21.Size = New System.Drawing.Size(185, 184)
-        Me.UserControl21.TabIndex = 12
-        Me.UserControl21.TabStop = False
-        Me.UserControl21.Visible = False
+        Me.Sharescrcontrol1.Location = New System.Drawing.Point(0, 40)
+        Me.Sharescrcontrol1.Name = "Sharescrcontrol1"
+        Me.Sharescrcontrol1.Size = New System.Drawing.Size(185, 184)
+        Me.Sharescrcontrol1.TabIndex = 12
+        Me.Sharescrcontrol1.TabStop = False
+        Me.Sharescrcontrol1.Visible = False
         '
         'Notification
         '
@@ -148,10 +148,10 @@ Partial Class Notification
         Me.Controls.Add(Me.FlatButton1)
         Me.Controls.Add(Me.FlatButton3)
         Me.Controls.Add(Me.FlatButton2)
-        Me.Controls.Add(Me.UserControl11)
-        Me.Controls.Add(Me.UserControl41)
-        Me.Controls.Add(Me.UserControl61)
-        Me.Controls.Add(Me.UserControl21)
+        Me.Controls.Add(Me.Viewscrcontrol1)
+        Me.Controls.Add(Me.Imageviewimage1)
+        Me.Controls.Add(Me.Locked1)
+        Me.Controls.Add(Me.Sharescrcontrol1)
         Me.DoubleBuffered = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.MaximizeBox = False
@@ -166,11 +166,11 @@ Partial Class Notification
 
     End Sub
     Friend WithEvents FlatButton1 As Quarenia.FlatButton
-    Friend WithEvents UserControl11 As Quarenia.Viewscrcontrol
-    Friend WithEvents UserControl21 As Quarenia.Sharescrcontrol
+    Friend WithEvents Viewscrcontrol1 As Quarenia.Viewscrcontrol
+    Friend WithEvents Sharescrcontrol1 As Quarenia.Sharescrcontrol
     Friend WithEvents FlatButton3 As Quarenia.FlatButton
-    Friend WithEvents UserControl41 As Quarenia.Imageviewimage
-    Friend WithEvents UserControl61 As Quarenia.locked
+    Friend WithEvents Imageviewimage1 As Quarenia.Imageviewimage
+    Friend WithEvents Locked1 As Quarenia.locked
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents Logo1 As Quarenia.Logo
     Friend WithEvents FlatButton2 As Quarenia.FlatButton

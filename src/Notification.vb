@@ -1,6 +1,6 @@
 ''' <summary>
-''' Popup with a left pane (UserControl11 or UserControl21) and a right pane (UserControl41 or
-''' UserControl61), swapped together by FlatButton1. FlatButton3's Tag, "pin" or "unpin", drives the
+''' Popup with a left pane (Viewscrcontrol1 or Sharescrcontrol1) and a right pane (Imageviewimage1 or
+''' Locked1), swapped together by FlatButton1. FlatButton3's Tag, "pin" or "unpin", drives the
 ''' fade timer.
 ''' </summary>
 Public Class Notification
@@ -10,9 +10,9 @@ Public Class Notification
     Private tip3 As New Customtip
 
     Private Sub Notification_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        UserControl41.Visible = True
-        UserControl21.Visible = False
-        UserControl11.Visible = True
+        Imageviewimage1.Visible = True
+        Sharescrcontrol1.Visible = False
+        Viewscrcontrol1.Visible = True
 
 
         Dim backbrush As New SolidBrush(Color.FromArgb(18, 19, 20))
@@ -63,23 +63,23 @@ Public Class Notification
         ' Tag alternates between "back" and "Next"; any value other than "back" takes the Else
         ' branch.
         If FlatButton1.Tag = "back" Then
-            UserControl41.Visible = False
-            UserControl61.Visible = True
+            Imageviewimage1.Visible = False
+            Locked1.Visible = True
 
             FlatButton1.BackgroundImageLayout = ImageLayout.Center
             FlatButton1.BackgroundImage = My.Resources.NEXTARROW
-            UserControl21.Visible = True
-            UserControl11.Visible = False
+            Sharescrcontrol1.Visible = True
+            Viewscrcontrol1.Visible = False
 
             FlatButton1.Tag = "Next"
         Else
-            UserControl41.Visible = True
-            UserControl61.Visible = False
+            Imageviewimage1.Visible = True
+            Locked1.Visible = False
 
             FlatButton1.BackgroundImageLayout = ImageLayout.Center
             FlatButton1.BackgroundImage = My.Resources.BACKARROW
-            UserControl21.Visible = False
-            UserControl11.Visible = True
+            Sharescrcontrol1.Visible = False
+            Viewscrcontrol1.Visible = True
 
             FlatButton1.Tag = "back"
         End If

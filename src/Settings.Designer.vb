@@ -26,7 +26,7 @@ Partial Class Settings
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Settings))
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Logo1 = New Quarenia.Logo()
-        Me.ITalk_TabControl1 = New Quarenia.CustomtabControl()
+        Me.CustomtabControl1 = New Quarenia.CustomtabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.CheckBox4 = New System.Windows.Forms.CheckBox()
@@ -88,7 +88,7 @@ Partial Class Settings
         Me.FlatButton5 = New Quarenia.FlatButton()
         Me.FlatButton1 = New Quarenia.FlatButton()
         Me.FlatButton2 = New Quarenia.FlatButton()
-        Me.ITalk_TabControl1.SuspendLayout()
+        Me.CustomtabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage3.SuspendLayout()
         Me.TabPage5.SuspendLayout()
@@ -115,26 +115,26 @@ Partial Class Settings
         Me.Logo1.Size = New System.Drawing.Size(126, 20)
         Me.Logo1.TabIndex = 12
         '
-        'ITalk_TabControl1
+        'CustomtabControl1
         '
-        Me.ITalk_TabControl1.Alignment = System.Windows.Forms.TabAlignment.Left
-        Me.ITalk_TabControl1.Controls.Add(Me.TabPage1)
-        Me.ITalk_TabControl1.Controls.Add(Me.TabPage3)
-        Me.ITalk_TabControl1.Controls.Add(Me.TabPage5)
-        Me.ITalk_TabControl1.Controls.Add(Me.TabPage4)
-        Me.ITalk_TabControl1.Controls.Add(Me.TabPage6)
-        Me.ITalk_TabControl1.Controls.Add(Me.TabPage7)
-        Me.ITalk_TabControl1.Controls.Add(Me.TabPage2)
-        Me.ITalk_TabControl1.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
-        Me.ITalk_TabControl1.ItemSize = New System.Drawing.Size(48, 180)
-        Me.ITalk_TabControl1.Location = New System.Drawing.Point(0, 46)
-        Me.ITalk_TabControl1.Multiline = True
-        Me.ITalk_TabControl1.Name = "ITalk_TabControl1"
-        Me.ITalk_TabControl1.SelectedIndex = 0
-        Me.ITalk_TabControl1.Size = New System.Drawing.Size(671, 382)
-        Me.ITalk_TabControl1.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
-        Me.ITalk_TabControl1.TabIndex = 2
-        Me.ITalk_TabControl1.TabStop = False
+        Me.CustomtabControl1.Alignment = System.Windows.Forms.TabAlignment.Left
+        Me.CustomtabControl1.Controls.Add(Me.TabPage1)
+        Me.CustomtabControl1.Controls.Add(Me.TabPage3)
+        Me.CustomtabControl1.Controls.Add(Me.TabPage5)
+        Me.CustomtabControl1.Controls.Add(Me.TabPage4)
+        Me.CustomtabControl1.Controls.Add(Me.TabPage6)
+        Me.CustomtabControl1.Controls.Add(Me.TabPage7)
+        Me.CustomtabControl1.Controls.Add(Me.TabPage2)
+        Me.CustomtabControl1.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
+        Me.CustomtabControl1.ItemSize = New System.Drawing.Size(48, 180)
+        Me.CustomtabControl1.Location = New System.Drawing.Point(0, 46)
+        Me.CustomtabControl1.Multiline = True
+        Me.CustomtabControl1.Name = "CustomtabControl1"
+        Me.CustomtabControl1.SelectedIndex = 0
+        Me.CustomtabControl1.Size = New System.Drawing.Size(671, 382)
+        Me.CustomtabControl1.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
+        Me.CustomtabControl1.TabIndex = 2
+        Me.CustomtabControl1.TabStop = False
         '
         'TabPage1
         '
@@ -1009,7 +1009,7 @@ Partial Class Settings
         Me.Controls.Add(Me.FlatButton5)
         Me.Controls.Add(Me.FlatButton1)
         Me.Controls.Add(Me.Logo1)
-        Me.Controls.Add(Me.ITalk_TabControl1)
+        Me.Controls.Add(Me.CustomtabControl1)
         Me.Controls.Add(Me.FlatButton2)
         Me.DoubleBuffered = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
@@ -1021,7 +1021,7 @@ Partial Class Settings
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Quarenia Settings"
         Me.TopMost = True
-        Me.ITalk_TabControl1.ResumeLayout(False)
+        Me.CustomtabControl1.ResumeLayout(False)
         Me.TabPage1.ResumeLayout(False)
         Me.TabPage1.PerformLayout()
         Me.TabPage3.ResumeLayout(False)
@@ -1046,7 +1046,7 @@ Partial Class Settings
 
     End Sub
     Friend WithEvents FlatButton2 As Quarenia.FlatButton
-    Friend WithEvents ITalk_TabControl1 As Quarenia.CustomtabControl
+    Friend WithEvents CustomtabControl1 As Quarenia.CustomtabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage

@@ -396,7 +396,7 @@ Public Class Settings
         ' Assumes exactly seven tab pages. Adding or removing a page needs this bound changed, or
         ' TabPages(i) throws.
         For i = 0 To 6
-            ITalk_TabControl1.TabPages(i).BackColor = clr.Color
+            CustomtabControl1.TabPages(i).BackColor = clr.Color
         Next
     End Sub
 

@@ -28,11 +28,11 @@ Partial Class Uploadanyimage
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.Cloudimg1 = New Quarenia.Img()
+        Me.Img1 = New Quarenia.Img()
         Me.FlatButton3 = New Quarenia.FlatButton()
         Me.FlatButton2 = New Quarenia.FlatButton()
         Me.FlatButton1 = New Quarenia.FlatButton()
-        Me.Cloud1 = New Quarenia.Drop()
+        Me.Drop1 = New Quarenia.Drop()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.FlatButton4 = New Quarenia.FlatButton()
         Me.Panel2.SuspendLayout()
@@ -67,7 +67,7 @@ Partial Class Uploadanyimage
         'Panel2
         '
         Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(80, Byte), Integer))
-        Me.Panel2.Controls.Add(Me.Cloudimg1)
+        Me.Panel2.Controls.Add(Me.Img1)
         Me.Panel2.Controls.Add(Me.Label2)
         Me.Panel2.Controls.Add(Me.Label1)
         Me.Panel2.Cursor = System.Windows.Forms.Cursors.Default
@@ -77,14 +77,14 @@ Partial Class Uploadanyimage
         Me.Panel2.Size = New System.Drawing.Size(288, 113)
         Me.Panel2.TabIndex = 89
         '
-        'Cloudimg1
+        'Img1
         '
-        Me.Cloudimg1.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(80, Byte), Integer))
-        Me.Cloudimg1.Location = New System.Drawing.Point(17, 31)
-        Me.Cloudimg1.Name = "Cloudimg1"
-        Me.Cloudimg1.Size = New System.Drawing.Size(64, 49)
-        Me.Cloudimg1.TabIndex = 99
-        Me.Cloudimg1.TabStop = False
+        Me.Img1.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(80, Byte), Integer))
+        Me.Img1.Location = New System.Drawing.Point(17, 31)
+        Me.Img1.Name = "Img1"
+        Me.Img1.Size = New System.Drawing.Size(64, 49)
+        Me.Img1.TabIndex = 99
+        Me.Img1.TabStop = False
         '
         'FlatButton3
         '
@@ -136,15 +136,15 @@ Partial Class Uploadanyimage
         Me.FlatButton1.Tag = "pin"
         Me.FlatButton1.TextColor = System.Drawing.Color.FromArgb(CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer))
         '
-        'Cloud1
+        'Drop1
         '
-        Me.Cloud1.BackColor = System.Drawing.Color.FromArgb(CType(CType(18, Byte), Integer), CType(CType(19, Byte), Integer), CType(CType(20, Byte), Integer))
-        Me.Cloud1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Cloud1.Location = New System.Drawing.Point(17, 41)
-        Me.Cloud1.Name = "Cloud1"
-        Me.Cloud1.Size = New System.Drawing.Size(254, 194)
-        Me.Cloud1.TabIndex = 98
-        Me.Cloud1.TabStop = False
+        Me.Drop1.BackColor = System.Drawing.Color.FromArgb(CType(CType(18, Byte), Integer), CType(CType(19, Byte), Integer), CType(CType(20, Byte), Integer))
+        Me.Drop1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Drop1.Location = New System.Drawing.Point(17, 41)
+        Me.Drop1.Name = "Drop1"
+        Me.Drop1.Size = New System.Drawing.Size(254, 194)
+        Me.Drop1.TabIndex = 98
+        Me.Drop1.TabStop = False
         '
         'Timer1
         '
@@ -180,7 +180,7 @@ Partial Class Uploadanyimage
         Me.Controls.Add(Me.FlatButton2)
         Me.Controls.Add(Me.FlatButton1)
         Me.Controls.Add(Me.Panel2)
-        Me.Controls.Add(Me.Cloud1)
+        Me.Controls.Add(Me.Drop1)
         Me.DoubleBuffered = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -204,8 +204,8 @@ Partial Class Uploadanyimage
     Friend WithEvents Label2 As Label
     Friend WithEvents Panel2 As Panel
     Friend WithEvents FlatButton3 As FlatButton
-    Friend WithEvents Cloud1 As Drop
-    Friend WithEvents Cloudimg1 As Img
+    Friend WithEvents Drop1 As Drop
+    Friend WithEvents Img1 As Img
     Friend WithEvents Timer1 As Timer
     Friend WithEvents FlatButton4 As FlatButton
 End Class

@@ -31,7 +31,7 @@ Public Class Uploadanyimage
     Dim tip3 As New Customtip
     Dim tip4 As New Customtip
 
-    Private Sub Cloud1_Click(sender As Object, e As EventArgs) Handles Cloud1.Click
+    Private Sub Drop1_Click(sender As Object, e As EventArgs) Handles Drop1.Click
         Try
             Using openFileDialog As New OpenFileDialog()
                 openFileDialog.Title = "Open Image"

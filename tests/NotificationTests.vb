@@ -32,7 +32,7 @@ Public Class NotificationTests
             Prepare()
             Dim notification As Quarenia.Notification = Forms.Notification
             notification.Show()
-            Dim view As Quarenia.Viewscrcontrol = notification.UserControl11
+            Dim view As Quarenia.Viewscrcontrol = notification.Viewscrcontrol1
             Choose(view.ListViewnotification2, 0, view)
             Assert.Equal("unpin", notification.FlatButton3.Tag)
             Choose(view.ListViewnotification2, 2, view)
@@ -48,9 +48,9 @@ Public Class NotificationTests
             Dim notification As Quarenia.Notification = Forms.Notification
             notification.Show()
             Click(notification, "FlatButton1_Click")
-            Assert.True(notification.UserControl21.Visible)
-            Assert.False(notification.UserControl11.Visible)
-            Dim share As Quarenia.Sharescrcontrol = notification.UserControl21
+            Assert.True(notification.Sharescrcontrol1.Visible)
+            Assert.False(notification.Viewscrcontrol1.Visible)
+            Dim share As Quarenia.Sharescrcontrol = notification.Sharescrcontrol1
             Choose(share.ListViewnotification2, 3, share)
             Pump(Function() Browsed().Contains("http://reddit.com/submit?url=" & Link))
         End Sub)
@@ -103,7 +103,7 @@ Public Class NotificationTests
                                     End Sub
             Dim notification As Quarenia.Notification = Forms.Notification
             notification.Show()
-            Choose(notification.UserControl11.ListViewnotification2, 3, notification.UserControl11)
+            Choose(notification.Viewscrcontrol1.ListViewnotification2, 3, notification.Viewscrcontrol1)
             answer.Dispose()
             Dim pages As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
             Pump(Function()

@@ -8,7 +8,7 @@ Public Class SettingsTests
     Private Function Opened(tab As Integer) As Quarenia.Settings
         Dim settings As Quarenia.Settings = Forms.Settings
         settings.Show()
-        settings.ITalk_TabControl1.SelectedIndex = tab
+        settings.CustomtabControl1.SelectedIndex = tab
         Return settings
     End Function
 

@@ -112,7 +112,7 @@ Public Class UploadTests
             Next
             Dim settings As Quarenia.Settings = Forms.Settings
             settings.Show()
-            settings.ITalk_TabControl1.SelectedIndex = 3
+            settings.CustomtabControl1.SelectedIndex = 3
             settings.RadioButton4.Checked = True
             settings.WatermarkTextBox1.Text = "127.0.0.1"
             settings.WatermarkTextBox2.Text = "9"
