@@ -88,8 +88,8 @@ Public Class Capturemenu
         ' and item 1 as exit.
         Dim captureitem As ListViewItem = Me.ListViewcapture1.Items.Add("")
         captureitem.Tag = data
-        data.directionimg = My.Resources.FULLSCREEN
-        data.directiontxt = "Full Screen Selection"
+        data.icon = My.Resources.FULLSCREEN
+        data.caption = "Full Screen Selection"
 
     End Sub
     Private Sub Exitcapture()
@@ -97,23 +97,23 @@ Public Class Capturemenu
 
         Dim captureitem As ListViewItem = Me.ListViewcapture1.Items.Add("")
         captureitem.Tag = data
-        data.directionimg = My.Resources._EXIT
-        data.directiontxt = "Exit Capture"
+        data.icon = My.Resources._EXIT
+        data.caption = "Exit Capture"
     End Sub
 
 #Region "Preveware"
     Private Sub Capturemenu_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        Dim indexx As ListViewItem
+        Dim item As ListViewItem
 
-        ' Activating the menu clears any selected paint tool and turns brus off.
+        ' Activating the menu clears any selected paint tool and turns painting off.
         If Painttools.ListViewpainttools1.SelectedIndices.Count > 0 Then
 
 
             For i As Integer = 0 To Painttools.ListViewpainttools1.SelectedIndices.Count - 1
-                indexx = Painttools.ListViewpainttools1.Items.Item(Painttools.ListViewpainttools1.SelectedIndices(i))
-                indexx.Selected = False
+                item = Painttools.ListViewpainttools1.Items.Item(Painttools.ListViewpainttools1.SelectedIndices(i))
+                item.Selected = False
             Next
-            Painttools.brus = False
+            Painttools.painting = False
 
         End If
     End Sub

@@ -98,7 +98,7 @@ Public Class Captureregion
         If e.Button <> MouseButtons.Left Then Return
         dragstart = e.Location
         dragend = e.Location
-        If Painttools.brus AndAlso selection.Contains(e.Location) Then
+        If Painttools.painting AndAlso selection.Contains(e.Location) Then
             drawing = True
         Else
             selecting = True

@@ -6,7 +6,7 @@ Imports System.Reflection
 ''' </summary>
 Public Class Customtip
     Inherits ToolTip
-    Private exstyle2 As Integer
+    Private classStyle As Integer
     Private Const GCL_STYLE As Integer = -26
     Private Const CS_DROPSHADOW As Integer = &H20000
 
@@ -15,17 +15,17 @@ Public Class Customtip
 
 
     Sub New()
-        exstyle2 = GetClassLongPtr32(Handle, GCL_STYLE)
+        classStyle = GetClassLongPtr32(Handle, GCL_STYLE)
         OwnerDraw = True
         UseFading = False
         ' The bit is subtracted only when it is set, so no other style bit is touched.
-        If (exstyle2 And CS_DROPSHADOW) = CS_DROPSHADOW Then
-            exstyle2 -= CS_DROPSHADOW
+        If (classStyle And CS_DROPSHADOW) = CS_DROPSHADOW Then
+            classStyle -= CS_DROPSHADOW
 
         End If
         ' Class styles are shared, so this applies to every window of this tooltip class in the
         ' process, not just this instance.
-        SetClassLongPtr32(Handle, GCL_STYLE, exstyle2)
+        SetClassLongPtr32(Handle, GCL_STYLE, classStyle)
         AddHandler Popup, AddressOf OnPopup
         AddHandler Draw, AddressOf OnDraw
     End Sub

@@ -1,6 +1,6 @@
 Imports System.Drawing.Drawing2D
 Public Class Errorscr
-    Dim blackPen As New SolidBrush(Color.FromArgb(213, 0, 80))
+    Dim accentBrush As New SolidBrush(Color.FromArgb(213, 0, 80))
     Private Sub Errorscr_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Dim g As Graphics = e.Graphics
         g.SmoothingMode = SmoothingMode.HighQuality
@@ -17,7 +17,7 @@ Public Class Errorscr
         Dim ft1 As New Font("Segoe UI", 10, FontStyle.Regular, GraphicsUnit.Pixel)
         ' The strip is a fixed 145 by 169 pixels, matching the designer height, so it does not
         ' stretch when the control is resized. Text at x=160 leaves a 15-pixel gap beside it.
-        g.FillRectangle(blackPen, x1, y1, 145, 169)
+        g.FillRectangle(accentBrush, x1, y1, 145, 169)
         ' x=42 roughly centres the 60-pixel icon in the strip: (145 - 60) / 2 = 42.5.
         g.DrawImage(icon, x, y, iconWidth, iconHeight)
         g.DrawString("ALERT", ft, Brushes.White, New Point(160, 44))

@@ -2,6 +2,6 @@
 ''' Icon and caption of one owner-drawn list row, kept in the row's Tag.
 ''' </summary>
 Public Class ExtraData
-    Public directionimg As Image
-    Public directiontxt As String
+    Public icon As Image
+    Public caption As String
 End Class

@@ -41,12 +41,12 @@ Public Class ListViewcapture
         Dim rec As New Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
         g.FillRectangle(fillBrush, rec)
 
-        Dim Column1font As New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
+        Dim headerFont As New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
         Dim measure As SizeF = g.MeasureString(e.Header.Text, e.Font)
         Dim TextSize As New Size(CInt(measure.Width), CInt(measure.Width))
-        g.DrawString(e.Header.Text, Column1font, Brushes.White, New Point(8, 5))
+        g.DrawString(e.Header.Text, headerFont, Brushes.White, New Point(8, 5))
         fillBrush.Dispose()
-        Column1font.Dispose()
+        headerFont.Dispose()
     End Sub
     Private Sub Me_DrawItem(sender As Object, e As DrawListViewItemEventArgs) Handles Me.DrawItem
 
@@ -72,10 +72,10 @@ Public Class ListViewcapture
         If e.ColumnIndex = 0 Then
 
 
-            ' Every row needs an ExtraData in Tag. With no Tag, reading data.directionimg throws.
+            ' Every row needs an ExtraData in Tag. With no Tag, reading data.icon throws.
             Dim data As ExtraData = e.Item.Tag
 
-            Dim Column2font As New Font("Segoe UI", 12, FontStyle.Regular, GraphicsUnit.Pixel)
+            Dim rowFont As New Font("Segoe UI", 12, FontStyle.Regular, GraphicsUnit.Pixel)
             ' The label starts 34 px in, to the right of the 11x10 icon drawn at x+11. Its width
             ' of Bounds.Width - 35 keeps it inside the row.
             Dim nameRect2 As RectangleF = New Rectangle(e.Bounds.X + 34, e.Bounds.Y + 15, e.Bounds.Width - 35, 18)
@@ -83,10 +83,10 @@ Public Class ListViewcapture
             Dim sf2 As New StringFormat()
             sf2.Alignment = StringAlignment.Near
             sf2.Trimming = StringTrimming.EllipsisPath
-            e.Graphics.DrawImage(data.directionimg, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
+            e.Graphics.DrawImage(data.icon, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
 
-            e.Graphics.DrawString(data.directiontxt, Column2font, Brushes.White, nameRect2, sf2)
-            Column2font.Dispose()
+            e.Graphics.DrawString(data.caption, rowFont, Brushes.White, nameRect2, sf2)
+            rowFont.Dispose()
             sf2.Dispose()
 
 

@@ -8,10 +8,9 @@ Public Class ListViewpainttools
     Inherits ListView
     Dim imgList As New ImageList()
     ''' <summary>
-    ''' Despite its name, this is an accent-colour brush. It fills the selection strip and the first
-    ''' pass of the selected label.
+    ''' The accent colour. It fills the selection strip and the first pass of the selected label.
     ''' </summary>
-    Dim blackPen As New SolidBrush(Color.FromArgb(213, 0, 80))
+    Dim accentBrush As New SolidBrush(Color.FromArgb(213, 0, 80))
     Dim selectedpen As New Pen(Color.Black, 3)
 
 
@@ -45,12 +44,12 @@ Public Class ListViewpainttools
         Dim rec As New Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
         g.FillRectangle(fillBrush, rec)
 
-        Dim Column1font As New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
+        Dim headerFont As New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
         Dim measure As SizeF = g.MeasureString(e.Header.Text, e.Font)
         Dim TextSize As New Size(CInt(measure.Width), CInt(measure.Width))
-        g.DrawString(e.Header.Text, Column1font, Brushes.White, New Point(8, 5))
+        g.DrawString(e.Header.Text, headerFont, Brushes.White, New Point(8, 5))
         fillBrush.Dispose()
-        Column1font.Dispose()
+        headerFont.Dispose()
     End Sub
     Private Sub Me_DrawItem(sender As Object, e As DrawListViewItemEventArgs) Handles Me.DrawItem
 
@@ -73,7 +72,7 @@ Public Class ListViewpainttools
             ' Every row needs an ExtraData in Tag. With no Tag, reading its fields throws.
             Dim data As ExtraData = e.Item.Tag
 
-            Dim Column2font As New Font("Segoe UI", 12, FontStyle.Regular, GraphicsUnit.Pixel)
+            Dim rowFont As New Font("Segoe UI", 12, FontStyle.Regular, GraphicsUnit.Pixel)
             Dim nameRect2 As RectangleF = New Rectangle(e.Bounds.X + 34, e.Bounds.Y + 15, e.Bounds.Width - 35, 18)
             Dim metadateRect As RectangleF = New Rectangle(e.Bounds.X + 10, e.Bounds.Y + 15, e.Bounds.Width - 9, 18)
 
@@ -88,22 +87,22 @@ Public Class ListViewpainttools
 
 
                 ' The 4-pixel strip is a fixed 46 px tall and does not follow Bounds.Height.
-                e.Graphics.FillRectangle(blackPen, e.Bounds.X, e.Bounds.Y, 4, 46)
+                e.Graphics.FillRectangle(accentBrush, e.Bounds.X, e.Bounds.Y, 4, 46)
 
-                e.Graphics.DrawImage(data.directionimg, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
+                e.Graphics.DrawImage(data.icon, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
 
-                e.Graphics.DrawString(data.directiontxt, Column2font, blackPen, nameRect2, sf2)
+                e.Graphics.DrawString(data.caption, rowFont, accentBrush, nameRect2, sf2)
                 ' The white label lands on the same rectangle after the accent one, so white is
                 ' what shows.
-                e.Graphics.DrawString(data.directiontxt, Column2font, Brushes.White, nameRect2, sf2)
+                e.Graphics.DrawString(data.caption, rowFont, Brushes.White, nameRect2, sf2)
             Else
 
                 ' Unselected rows get no fill and no strip, only the label and the icon.
-                e.Graphics.DrawString(data.directiontxt, Column2font, Brushes.White, nameRect2, sf2)
-                e.Graphics.DrawImage(data.directionimg, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
+                e.Graphics.DrawString(data.caption, rowFont, Brushes.White, nameRect2, sf2)
+                e.Graphics.DrawImage(data.icon, e.Bounds.X + 11, e.Bounds.Y + 18, 11, 10)
 
             End If
-            Column2font.Dispose()
+            rowFont.Dispose()
             sf2.Dispose()
 
 

@@ -129,7 +129,7 @@ Public Class Login
         tip2.Hide(FlatButton1)
     End Sub
 
-    Private Async Function Logintoss(ByVal user As String, ByVal pass As String) As Task(Of String)
+    Private Async Function LoginToServer(ByVal user As String, ByVal pass As String) As Task(Of String)
         Return Await Task.Factory.StartNew(Function()
                                                Try
                                                    Dim wC As New WebClient
@@ -160,7 +160,7 @@ Public Class Login
     Private Async Sub FlatButton4_Click(sender As Object, e As EventArgs) Handles FlatButton4.Click
         Try
             Dim logreturn1 As String
-            logreturn1 = Await Logintoss(WatermarkTextBox1.Text, WatermarkTextBox2.Text)
+            logreturn1 = Await LoginToServer(WatermarkTextBox1.Text, WatermarkTextBox2.Text)
             If logreturn1 = "success" Then
                 My.Settings.LOGGED = True
                 If My.Settings.FIRSTRUN = True Then

@@ -1,17 +1,17 @@
 ''' <summary>
-''' Tool window of a region capture. Picking Pencil, Line, Rectangle or Circle sets brus and shape,
-''' so that dragging inside the selection draws that shape with the slider's pen width; Send uploads
-''' the selection. Row order fixes the indexes: 0 to 3 the shapes in ShapeTypes order, 4 Send.
+''' Tool window of a region capture. Picking Pencil, Line, Rectangle or Circle sets painting and
+''' shape, so that dragging inside the selection draws that shape with the slider's pen width; Send
+''' uploads the selection. Row order fixes the indexes: 0 to 3 the shapes in ShapeTypes order, 4 Send.
 ''' </summary>
 Public Class Painttools
-    Public brus As Boolean = False
+    Public painting As Boolean = False
     Public shape As ShapeTypes = ShapeTypes.FreeHand
 
     Private Sub addtool(image As Image, text As String)
         Dim data As New ExtraData
         ListViewpainttools1.Items.Add("").Tag = data
-        data.directionimg = image
-        data.directiontxt = text
+        data.icon = image
+        data.caption = text
     End Sub
 
     Private Sub Painttools_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -32,7 +32,7 @@ Public Class Painttools
             Captureregion.Send()
         Else
             shape = CType(index, ShapeTypes)
-            brus = True
+            painting = True
         End If
     End Sub
 

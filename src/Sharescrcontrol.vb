@@ -31,26 +31,26 @@ Public Class Sharescrcontrol
     Private Sub facebookshare()
         Dim itemextra As New ExtraData
         ListViewnotification2.Items.Add("").Tag = itemextra
-        itemextra.directionimg = My.Resources.FACEBOOK
-        itemextra.directiontxt = "Share On Facebook"
+        itemextra.icon = My.Resources.FACEBOOK
+        itemextra.caption = "Share On Facebook"
     End Sub
     Private Sub twittershare()
         Dim itemextra As New ExtraData
         ListViewnotification2.Items.Add("").Tag = itemextra
-        itemextra.directionimg = My.Resources.TW
-        itemextra.directiontxt = "Share On Twitter"
+        itemextra.icon = My.Resources.TW
+        itemextra.caption = "Share On Twitter"
     End Sub
     Private Sub googleshare()
         Dim itemextra As New ExtraData
         ListViewnotification2.Items.Add("").Tag = itemextra
-        itemextra.directionimg = My.Resources.GOOGLE
-        itemextra.directiontxt = "Share On Google"
+        itemextra.icon = My.Resources.GOOGLE
+        itemextra.caption = "Share On Google"
     End Sub
     Private Sub redditshare()
         Dim itemextra As New ExtraData
         ListViewnotification2.Items.Add("").Tag = itemextra
-        itemextra.directionimg = My.Resources.REDDIT
-        itemextra.directiontxt = "Share On Reddit"
+        itemextra.icon = My.Resources.REDDIT
+        itemextra.caption = "Share On Reddit"
     End Sub
 
     ''' <summary>

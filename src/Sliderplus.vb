@@ -49,11 +49,11 @@ Public Class Sliderplus
     Private Sub Sliderplus_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim x As Single = ValueToX(SliderValue)
 
-        Dim percenfillBrush As New SolidBrush(Color.FromArgb(213, 0, 80))
+        Dim fillBrush As New SolidBrush(Color.FromArgb(213, 0, 80))
 
 
-        e.Graphics.FillRectangle(percenfillBrush, 0, 0, x, Me.ClientSize.Height)
-        percenfillBrush.Dispose()
+        e.Graphics.FillRectangle(fillBrush, 0, 0, x, Me.ClientSize.Height)
+        fillBrush.Dispose()
 
     End Sub
 

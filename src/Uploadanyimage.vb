@@ -211,20 +211,20 @@ Public Class Uploadanyimage
         Return Await Task(Of String).Factory.StartNew(Function()
                                                     Try
 
-                                                        Dim cp As New WebClient
+                                                        Dim client As New WebClient
                                                         ' With neither proxy setting on, WebClient keeps
                                                         ' its default proxy. ENABLEPROXY with an empty host
                                                         ' or port also means no proxy.
                                                         If My.Settings.ENABLEPROXY Then
                                                             If My.Settings.PHOST = "" Or My.Settings.PPORT = "" Then
-                                                                cp.Proxy = Nothing
+                                                                client.Proxy = Nothing
                                                             Else
-                                                                cp.Proxy = New WebProxy(My.Settings.PHOST + ":" + My.Settings.PPORT)
+                                                                client.Proxy = New WebProxy(My.Settings.PHOST + ":" + My.Settings.PPORT)
                                                             End If
                                                         ElseIf My.Settings.DISABLEPROXY Then
-                                                            cp.Proxy = Nothing
+                                                            client.Proxy = Nothing
                                                         End If
-                                                        Using cp.OpenRead("http://www.google.com")
+                                                        Using client.OpenRead("http://www.google.com")
 
                                                             Dim values As New Specialized.NameValueCollection
                                                             ' The whole file is held in memory and Base64 grows
@@ -236,7 +236,7 @@ Public Class Uploadanyimage
                                                             If Properties.Google = True Then
                                                                 values.Add("directurl", Convert.ToString(True))
                                                             End If
-                                                            Dim responseBytes = cp.UploadValues("https://imagehost.example/configuration/upload.php", values)
+                                                            Dim responseBytes = client.UploadValues("https://imagehost.example/configuration/upload.php", values)
                                                             Dim responsefromserver As String
                                                             ' ASCII decoding turns any non-ASCII byte in the
                                                             ' reply into "?".

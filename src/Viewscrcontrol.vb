@@ -33,49 +33,49 @@ Public Class Viewscrcontrol
     ''' ExtraData stored in Tag.
     ''' </summary>
     Private Sub viewimage()
-        Dim newproduct As ExtraData = New ExtraData()
+        Dim itemextra As ExtraData = New ExtraData()
 
 
-        ListViewnotification2.Items.Add("").Tag = newproduct
+        ListViewnotification2.Items.Add("").Tag = itemextra
         'this part here aim is to put the ExtraData object with the item
 
-        newproduct.directionimg = My.Resources.VIEWIMAGE
-        newproduct.directiontxt = "View Image"
+        itemextra.icon = My.Resources.VIEWIMAGE
+        itemextra.caption = "View Image"
 
     End Sub
 
     Private Sub saveimage()
-        Dim newproduct As ExtraData = New ExtraData()
+        Dim itemextra As ExtraData = New ExtraData()
 
-        ListViewnotification2.Items.Add("").Tag = newproduct
+        ListViewnotification2.Items.Add("").Tag = itemextra
         'this part here aim is to put the ExtraData object with the item
 
-        newproduct.directionimg = My.Resources.SAVE
-        newproduct.directiontxt = "Save Image"
+        itemextra.icon = My.Resources.SAVE
+        itemextra.caption = "Save Image"
 
 
     End Sub
 
     Private Sub copyimage()
-        Dim newproduct As ExtraData = New ExtraData()
+        Dim itemextra As ExtraData = New ExtraData()
 
-        ListViewnotification2.Items.Add("").Tag = newproduct
+        ListViewnotification2.Items.Add("").Tag = itemextra
         'this part here aim is to put the ExtraData object with the item
 
-        newproduct.directionimg = My.Resources.COPYLINK
-        newproduct.directiontxt = "Copy Image"
+        itemextra.icon = My.Resources.COPYLINK
+        itemextra.caption = "Copy Image"
 
 
     End Sub
 
     Private Sub printimage()
-        Dim newproduct As ExtraData = New ExtraData()
+        Dim itemextra As ExtraData = New ExtraData()
 
-        ListViewnotification2.Items.Add("").Tag = newproduct
+        ListViewnotification2.Items.Add("").Tag = itemextra
         'this part here aim is to put the ExtraData object with the item
 
-        newproduct.directionimg = My.Resources.PRINT
-        newproduct.directiontxt = "Print Image"
+        itemextra.icon = My.Resources.PRINT
+        itemextra.caption = "Print Image"
     End Sub
 
     ''' <summary>
@@ -254,11 +254,11 @@ Public Class Viewscrcontrol
 
             Loop
 
-            Dim scaled__1 As New SizeF(scalepercent * imageclone.Width / imageclone.HorizontalResolution, scalepercent * imageclone.Height / imageclone.VerticalResolution)
+            Dim scaled As New SizeF(scalepercent * imageclone.Width / imageclone.HorizontalResolution, scalepercent * imageclone.Height / imageclone.VerticalResolution)
             ' Half the leftover space on each side centres the image. The offset is negative if it
             ' still does not fit at 2%.
-            Dim p As New PointF((e.PageBounds.Width - scaled__1.Width) / 2, (e.PageBounds.Height - scaled__1.Height) / 2)
-            e.Graphics.DrawImage(imageclone, New RectangleF(p, scaled__1))
+            Dim p As New PointF((e.PageBounds.Width - scaled.Width) / 2, (e.PageBounds.Height - scaled.Height) / 2)
+            e.Graphics.DrawImage(imageclone, New RectangleF(p, scaled))
 
             imagebmp.Dispose()
             imageclone.Dispose()
