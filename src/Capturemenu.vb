@@ -31,7 +31,6 @@ Public Class Capturemenu
     Private Const SWP_NOMOVE As UInteger = &H2
 
     Private Shared HWND_TOPMOST As IntPtr = New IntPtr(-1)
-#Region "Need This"
     Protected Overrides Sub OnMove(e As EventArgs)
         MyBase.OnMove(e)
 
@@ -79,7 +78,6 @@ Public Class Capturemenu
             Return cp
         End Get
     End Property
-#End Region
 
     Private Sub Capturefull()
         Dim data As New ExtraData
@@ -101,7 +99,6 @@ Public Class Capturemenu
         data.caption = "Exit Capture"
     End Sub
 
-#Region "Preveware"
     Private Sub Capturemenu_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Dim item As ListViewItem
 
@@ -131,7 +128,6 @@ Public Class Capturemenu
         End If
     End Sub
 
-#End Region
 
     Private Sub Capturemenu_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.Alt = True AndAlso e.KeyCode = Keys.F4 Then

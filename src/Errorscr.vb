@@ -9,15 +9,13 @@ Public Class Errorscr
         Dim icon As Image = My.Resources.TRIANGLE
         Dim x As Integer = 42
         Dim y As Integer = 40
-        Dim x1 As Integer = 0
-        Dim y1 As Integer = 0
         Dim iconWidth As Integer = 60
         Dim iconHeight As Integer = 52
         Dim ft As New Font("Segoe UI", 14, FontStyle.Bold, GraphicsUnit.Pixel)
         Dim ft1 As New Font("Segoe UI", 10, FontStyle.Regular, GraphicsUnit.Pixel)
         ' The strip is a fixed 145 by 169 pixels, matching the designer height, so it does not
         ' stretch when the control is resized. Text at x=160 leaves a 15-pixel gap beside it.
-        g.FillRectangle(accentBrush, x1, y1, 145, 169)
+        g.FillRectangle(accentBrush, 0, 0, 145, 169)
         ' x=42 roughly centres the 60-pixel icon in the strip: (145 - 60) / 2 = 42.5.
         g.DrawImage(icon, x, y, iconWidth, iconHeight)
         g.DrawString("ALERT", ft, Brushes.White, New Point(160, 44))

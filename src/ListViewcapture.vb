@@ -38,12 +38,9 @@ Public Class ListViewcapture
 
 
         Dim fillBrush As New SolidBrush(Color.FromArgb(200, 26, 27, 28))
-        Dim rec As New Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
-        g.FillRectangle(fillBrush, rec)
+        g.FillRectangle(fillBrush, e.Bounds)
 
         Dim headerFont As New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
-        Dim measure As SizeF = g.MeasureString(e.Header.Text, e.Font)
-        Dim TextSize As New Size(CInt(measure.Width), CInt(measure.Width))
         g.DrawString(e.Header.Text, headerFont, Brushes.White, New Point(8, 5))
         fillBrush.Dispose()
         headerFont.Dispose()

@@ -11,7 +11,6 @@ Public Class ListViewpainttools
     ''' The accent colour. It fills the selection strip and the first pass of the selected label.
     ''' </summary>
     Dim accentBrush As New SolidBrush(Color.FromArgb(213, 0, 80))
-    Dim selectedpen As New Pen(Color.Black, 3)
 
 
     Sub New()
@@ -41,12 +40,9 @@ Public Class ListViewpainttools
 
 
         Dim fillBrush As New SolidBrush(Color.FromArgb(200, 26, 27, 28))
-        Dim rec As New Rectangle(e.Bounds.Left, e.Bounds.Top, e.Bounds.Width, e.Bounds.Height)
-        g.FillRectangle(fillBrush, rec)
+        g.FillRectangle(fillBrush, e.Bounds)
 
         Dim headerFont As New Font("Segoe UI", 14, FontStyle.Regular, GraphicsUnit.Pixel)
-        Dim measure As SizeF = g.MeasureString(e.Header.Text, e.Font)
-        Dim TextSize As New Size(CInt(measure.Width), CInt(measure.Width))
         g.DrawString(e.Header.Text, headerFont, Brushes.White, New Point(8, 5))
         fillBrush.Dispose()
         headerFont.Dispose()
@@ -74,7 +70,6 @@ Public Class ListViewpainttools
 
             Dim rowFont As New Font("Segoe UI", 12, FontStyle.Regular, GraphicsUnit.Pixel)
             Dim nameRect2 As RectangleF = New Rectangle(e.Bounds.X + 34, e.Bounds.Y + 15, e.Bounds.Width - 35, 18)
-            Dim metadateRect As RectangleF = New Rectangle(e.Bounds.X + 10, e.Bounds.Y + 15, e.Bounds.Width - 9, 18)
 
             Dim sf2 As New StringFormat()
             sf2.Alignment = StringAlignment.Near

@@ -144,10 +144,9 @@ Public Class Login
                                                    End If
                                                    Using wC.OpenRead("http://www.google.com")
                                                        Dim Data As New NameValueCollection
-                                                       Data.Add("username", Convert.ToString(user))
-                                                       Data.Add("password", Convert.ToString(getSHA1Hash(pass)))
+                                                       Data.Add("username", user)
+                                                       Data.Add("password", getSHA1Hash(pass))
                                                        Dim response As Byte() = wC.UploadValues("https://www.sync-portal.example/configuration/login.php", Data)
-                                                       Dim responseData As New NameValueCollection
                                                        Dim result As String = System.Text.Encoding.ASCII.GetString(response)
                                                        Return result
                                                    End Using

@@ -15,7 +15,6 @@ Public Class Notification
         Viewscrcontrol1.Visible = True
 
 
-        Dim backbrush As New SolidBrush(Color.FromArgb(18, 19, 20))
 
         ' Location is overwritten for every screen, so the last entry of AllScreens decides
         ' placement. The first true flag below wins; with none set, Location stays as it was.
@@ -23,7 +22,7 @@ Public Class Notification
 
             Dim screenarea As Rectangle = scrn.WorkingArea
 
-            Me.BackColor = backbrush.Color
+            Me.BackColor = Color.FromArgb(18, 19, 20)
 
             If My.Settings.LEFTTOP Then
                 Me.Location = New Point(0, 0)

@@ -6,8 +6,6 @@ Public Class Settings
     Private drag As Boolean
     Private mousex As Integer
     Private mousey As Integer
-    Dim clr As New SolidBrush(Color.FromArgb(18, 19, 20))
-    Dim clr2 As New SolidBrush(Color.FromArgb(34, 35, 38))
     Private x As Integer = 0, y As Integer = 0
     ''' <summary>
     ''' Matches the 24 by 20 size of the position buttons, so the icon covers the whole button from
@@ -390,13 +388,13 @@ Public Class Settings
         End If
         ' Replaces the designer colours at load time, so changes made in the designer to these
         ' backgrounds have no effect.
-        Me.BackColor = clr2.Color
+        Me.BackColor = Color.FromArgb(34, 35, 38)
 
         Dim i As Integer
         ' Assumes exactly seven tab pages. Adding or removing a page needs this bound changed, or
         ' TabPages(i) throws.
         For i = 0 To 6
-            CustomtabControl1.TabPages(i).BackColor = clr.Color
+            CustomtabControl1.TabPages(i).BackColor = Color.FromArgb(18, 19, 20)
         Next
     End Sub
 

@@ -43,12 +43,10 @@ Public Class Uploadanyimage
                     ' Integer division rounds down, so 1536 bytes shows "1 KB" and anything under
                     ' 1024 bytes shows "0 KB".
                     Label2.Text = filesize \ 1024 & " KB"
-                    Dim AA As String
-                    AA = openFileDialog.FileName
                     ' Both settings start as the local path. A search-mode upload later overwrites
                     ' IMGURURL, while IMAGE keeps the path for the plain upload.
-                    My.Settings.IMGURURL = AA
-                    My.Settings.IMAGE = AA
+                    My.Settings.IMGURURL = openFileDialog.FileName
+                    My.Settings.IMAGE = openFileDialog.FileName
                     My.Settings.Save()
                     ' The upload and search buttons start hidden in the designer and appear only
                     ' once a file has been chosen.
@@ -231,8 +229,8 @@ Public Class Uploadanyimage
                                                             ' it by 4/3. For example, a 3 MB image becomes a 4
                                                             ' MB form field.
                                                             values.Add("image", Convert.ToBase64String(File.ReadAllBytes(image)))
-                                                            values.Add("username", Convert.ToString(My.Settings.USERID))
-                                                            values.Add("password", Convert.ToString(My.Settings.USERPASSWORD))
+                                                            values.Add("username", My.Settings.USERID)
+                                                            values.Add("password", My.Settings.USERPASSWORD)
                                                             If Properties.Google = True Then
                                                                 values.Add("directurl", Convert.ToString(True))
                                                             End If

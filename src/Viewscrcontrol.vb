@@ -121,7 +121,7 @@ Public Class Viewscrcontrol
 
                     ' Reading the bytes first means the file on disk is not held open while the
                     ' bitmap exists.
-                    Dim buffer() As Byte = IO.File.ReadAllBytes((My.Settings.IMAGE))
+                    Dim buffer() As Byte = IO.File.ReadAllBytes(My.Settings.IMAGE)
                     Dim streamimage As IO.MemoryStream = New IO.MemoryStream(buffer)
                     Dim imagebmp As Bitmap = New Bitmap(streamimage)
                     Dim imageclone As Image = CType(imagebmp.Clone(), Image)
@@ -179,7 +179,7 @@ Public Class Viewscrcontrol
                 AddHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
 
                 If IO.File.Exists(My.Settings.IMAGE) Then
-                    Dim buffer() As Byte = IO.File.ReadAllBytes((My.Settings.IMAGE))
+                    Dim buffer() As Byte = IO.File.ReadAllBytes(My.Settings.IMAGE)
                     Dim streamimage As IO.MemoryStream = New IO.MemoryStream(buffer)
                     Dim imagebmp As Bitmap = New Bitmap(streamimage)
                     Dim imageclone As Image = CType(imagebmp.Clone(), Image)
