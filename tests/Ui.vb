@@ -27,14 +27,24 @@ Module Ui
     ''' </summary>
     Public Sub Fresh()
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            form.Dispose()
-        Next
-        Forms.Main = Nothing
+        CloseForms()
         If Watch IsNot Nothing Then Watch.Dispose()
         Net.WebRequest.DefaultWebProxy = SystemProxy
         Saved.Reset()
         Cursor.Position = Point.Empty
+    End Sub
+
+    ''' <summary>
+    ''' Disposes the tray icon of this thread's Main, every open form and that Main. Mono's NotifyIcon
+    ''' does not join the container it is made with, so disposing Main leaves its icon; one left shown
+    ''' is taken out by Mono's finalizer after the display has gone, which ends the runner with an error.
+    ''' </summary>
+    Private Sub CloseForms()
+        Forms.Main.NotifyIcon1.Dispose()
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            form.Dispose()
+        Next
+        Forms.Main = Nothing
     End Sub
 
     Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
@@ -53,15 +63,19 @@ Module Ui
 
     ''' <summary>
     ''' Runs a test on the one thread that owns every form of the tests, as the program's forms share
-    ''' its one UI thread, after Fresh.
+    ''' its one UI thread, after Fresh, and closes its forms when it ends.
     ''' </summary>
     Public Sub OnUi(body As Action)
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim()
             Work.Add(Sub()
                          Try
-                             Fresh()
-                             body()
+                             Try
+                                 Fresh()
+                                 body()
+                             Finally
+                                 CloseForms()
+                             End Try
                          Catch ex As Exception
                              failure = ex
                          Finally
