@@ -22,12 +22,11 @@ Module Ui
     Private ReadOnly SystemProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
 
     ''' <summary>
-    ''' Closes every form, resets the settings and the system's proxy to their defaults and lets awaits
-    ''' resume on this thread.
+    ''' Resets the settings and the system's proxy to their defaults and lets awaits resume on this
+    ''' thread; the test before closed its forms when it ended.
     ''' </summary>
     Public Sub Fresh()
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        CloseForms()
         If Watch IsNot Nothing Then Watch.Dispose()
         Net.WebRequest.DefaultWebProxy = SystemProxy
         Saved.Reset()
